@@ -1,0 +1,684 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_Cadastro_Tipo_Modelo_Veiculo
+    Inherits System.Windows.Forms.Form
+
+    'Descartar substituições de formulário para limpar a lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Exigido pelo Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'OBSERVAÇÃO: o procedimento a seguir é exigido pelo Windows Form Designer
+    'Pode ser modificado usando o Windows Form Designer.  
+    'Não o modifique usando o editor de códigos.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.Tsp_Barra_Opcoes = New System.Windows.Forms.ToolStrip()
+        Me.Tsp_Barra_Opcoes_Tsb_Novo = New System.Windows.Forms.ToolStripButton()
+        Me.Tsp_Barra_Opcoes_Tsb_Salvar = New System.Windows.Forms.ToolStripButton()
+        Me.Tsp_Barra_Opcoes_Tsb_Excluir = New System.Windows.Forms.ToolStripButton()
+        Me.Tsp_Barra_Opcoes_Tss_Separator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Tsp_Barra_Opcoes_Tsb_Localizar = New System.Windows.Forms.ToolStripButton()
+        Me.Tsp_Barra_Opcoes_Tsb_Imprimir = New System.Windows.Forms.ToolStripButton()
+        Me.Tsp_Barra_Opcoes_Tss_Separator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Tsp_Barra_Opcoes_Tsb_Primeiro = New System.Windows.Forms.ToolStripButton()
+        Me.Tsp_Barra_Opcoes_Tsb_Anterior = New System.Windows.Forms.ToolStripButton()
+        Me.Tsp_Barra_Opcoes_Tsb_Proximo = New System.Windows.Forms.ToolStripButton()
+        Me.Tsp_Barra_Opcoes_Tsb_Ultimo = New System.Windows.Forms.ToolStripButton()
+        Me.Tsp_Barra_Opcoes_Tss_Separator3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Tsp_Barra_Opcoes_Tsb_Fechar = New System.Windows.Forms.ToolStripButton()
+        Me.Sts_Barra_Situacao = New System.Windows.Forms.StatusStrip()
+        Me.Sts_Barra_Situacao_Tssl_Data_Cadastro = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.Sts_Barra_Situacao_Tssl_Ultima_Movimentacao = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.Sts_Barra_Situacao_Tssl_Usuario_Data = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.Gbx_Dados = New System.Windows.Forms.GroupBox()
+        Me.Chk_Ativo = New System.Windows.Forms.CheckBox()
+        Me.Txt_Sigla = New System.Windows.Forms.TextBox()
+        Me.Lbl_Sigla = New System.Windows.Forms.Label()
+        Me.Pbx_Logo_Marca = New System.Windows.Forms.PictureBox()
+        Me.Pbx_Imagem_Tras = New System.Windows.Forms.PictureBox()
+        Me.Pbx_Imagem_Frente = New System.Windows.Forms.PictureBox()
+        Me.Pbx_Imagem_Lado = New System.Windows.Forms.PictureBox()
+        Me.Btn_Reg_Ult_Tipo_Marca_Veiculo = New System.Windows.Forms.Button()
+        Me.Btn_Reg_Pri_Tipo_Marca_Veiculo = New System.Windows.Forms.Button()
+        Me.Btn_Reg_Prox_Tipo_Marca_Veiculo = New System.Windows.Forms.Button()
+        Me.Btn_Reg_Ant_Tipo_Marca_Veiculo = New System.Windows.Forms.Button()
+        Me.Btn_Cadastro_Tipo_Marca_Veiculo = New System.Windows.Forms.Button()
+        Me.Txt_Sg_Tipo_Marca_Veiculo = New System.Windows.Forms.TextBox()
+        Me.Txt_Ds_Tipo_Marca_Veiculo = New System.Windows.Forms.TextBox()
+        Me.Btn_Localiza_Tipo_Marca_Veiculo = New System.Windows.Forms.Button()
+        Me.Txt_Id_Tipo_Marca_Veiculo = New System.Windows.Forms.TextBox()
+        Me.Txt_Descricao = New System.Windows.Forms.TextBox()
+        Me.Lbl_Descricao = New System.Windows.Forms.Label()
+        Me.Txt_Id = New System.Windows.Forms.TextBox()
+        Me.Lbl_Id = New System.Windows.Forms.Label()
+        Me.Lbl_Tipo_Marca_Veiculo = New System.Windows.Forms.Label()
+        Me.Lbl_Imagem_Tras = New System.Windows.Forms.Label()
+        Me.Lbl_Imagem_Lado = New System.Windows.Forms.Label()
+        Me.Lbl_Imagem_Frente = New System.Windows.Forms.Label()
+        Me.Lbl_Logo_Marca = New System.Windows.Forms.Label()
+        Me.Ttp_TextoAjuda = New System.Windows.Forms.ToolTip(Me.components)
+        Me.Ofd_Imagens = New System.Windows.Forms.OpenFileDialog()
+        Me.Tsp_Barra_Opcoes_Tss_Separator4 = New System.Windows.Forms.ToolStripSeparator()
+        Me.Tsp_Barra_Opcoes_Tsb_Padrao = New System.Windows.Forms.ToolStripButton()
+        Me.Tsp_Barra_Opcoes.SuspendLayout()
+        Me.Sts_Barra_Situacao.SuspendLayout()
+        Me.Gbx_Dados.SuspendLayout()
+        CType(Me.Pbx_Logo_Marca, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Pbx_Imagem_Tras, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Pbx_Imagem_Frente, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Pbx_Imagem_Lado, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Tsp_Barra_Opcoes
+        '
+        Me.Tsp_Barra_Opcoes.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
+        Me.Tsp_Barra_Opcoes.ImageScalingSize = New System.Drawing.Size(32, 32)
+        Me.Tsp_Barra_Opcoes.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Tsp_Barra_Opcoes_Tsb_Novo, Me.Tsp_Barra_Opcoes_Tsb_Salvar, Me.Tsp_Barra_Opcoes_Tsb_Excluir, Me.Tsp_Barra_Opcoes_Tss_Separator1, Me.Tsp_Barra_Opcoes_Tsb_Localizar, Me.Tsp_Barra_Opcoes_Tsb_Imprimir, Me.Tsp_Barra_Opcoes_Tss_Separator2, Me.Tsp_Barra_Opcoes_Tsb_Primeiro, Me.Tsp_Barra_Opcoes_Tsb_Anterior, Me.Tsp_Barra_Opcoes_Tsb_Proximo, Me.Tsp_Barra_Opcoes_Tsb_Ultimo, Me.Tsp_Barra_Opcoes_Tss_Separator3, Me.Tsp_Barra_Opcoes_Tsb_Fechar, Me.Tsp_Barra_Opcoes_Tss_Separator4, Me.Tsp_Barra_Opcoes_Tsb_Padrao})
+        Me.Tsp_Barra_Opcoes.Location = New System.Drawing.Point(0, 0)
+        Me.Tsp_Barra_Opcoes.Name = "Tsp_Barra_Opcoes"
+        Me.Tsp_Barra_Opcoes.Padding = New System.Windows.Forms.Padding(2, 0, 2, 0)
+        Me.Tsp_Barra_Opcoes.Size = New System.Drawing.Size(846, 54)
+        Me.Tsp_Barra_Opcoes.TabIndex = 0
+        Me.Tsp_Barra_Opcoes.Text = "ToolStrip1"
+        '
+        'Tsp_Barra_Opcoes_Tsb_Novo
+        '
+        Me.Tsp_Barra_Opcoes_Tsb_Novo.Image = My.Resources.Resources.add
+        Me.Tsp_Barra_Opcoes_Tsb_Novo.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.Tsp_Barra_Opcoes_Tsb_Novo.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Tsp_Barra_Opcoes_Tsb_Novo.Name = "Tsp_Barra_Opcoes_Tsb_Novo"
+        Me.Tsp_Barra_Opcoes_Tsb_Novo.Size = New System.Drawing.Size(40, 51)
+        Me.Tsp_Barra_Opcoes_Tsb_Novo.Text = "&Novo"
+        Me.Tsp_Barra_Opcoes_Tsb_Novo.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        '
+        'Tsp_Barra_Opcoes_Tsb_Salvar
+        '
+        Me.Tsp_Barra_Opcoes_Tsb_Salvar.Enabled = False
+        Me.Tsp_Barra_Opcoes_Tsb_Salvar.Image = My.Resources.Resources.accept
+        Me.Tsp_Barra_Opcoes_Tsb_Salvar.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.Tsp_Barra_Opcoes_Tsb_Salvar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Tsp_Barra_Opcoes_Tsb_Salvar.Name = "Tsp_Barra_Opcoes_Tsb_Salvar"
+        Me.Tsp_Barra_Opcoes_Tsb_Salvar.Size = New System.Drawing.Size(42, 51)
+        Me.Tsp_Barra_Opcoes_Tsb_Salvar.Text = "&Salvar"
+        Me.Tsp_Barra_Opcoes_Tsb_Salvar.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        '
+        'Tsp_Barra_Opcoes_Tsb_Excluir
+        '
+        Me.Tsp_Barra_Opcoes_Tsb_Excluir.Enabled = False
+        Me.Tsp_Barra_Opcoes_Tsb_Excluir.Image = My.Resources.Resources.remove
+        Me.Tsp_Barra_Opcoes_Tsb_Excluir.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.Tsp_Barra_Opcoes_Tsb_Excluir.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Tsp_Barra_Opcoes_Tsb_Excluir.Name = "Tsp_Barra_Opcoes_Tsb_Excluir"
+        Me.Tsp_Barra_Opcoes_Tsb_Excluir.Size = New System.Drawing.Size(46, 51)
+        Me.Tsp_Barra_Opcoes_Tsb_Excluir.Text = "&Excluir"
+        Me.Tsp_Barra_Opcoes_Tsb_Excluir.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        '
+        'Tsp_Barra_Opcoes_Tss_Separator1
+        '
+        Me.Tsp_Barra_Opcoes_Tss_Separator1.Name = "Tsp_Barra_Opcoes_Tss_Separator1"
+        Me.Tsp_Barra_Opcoes_Tss_Separator1.Size = New System.Drawing.Size(6, 54)
+        '
+        'Tsp_Barra_Opcoes_Tsb_Localizar
+        '
+        Me.Tsp_Barra_Opcoes_Tsb_Localizar.Image = My.Resources.Resources.search
+        Me.Tsp_Barra_Opcoes_Tsb_Localizar.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.Tsp_Barra_Opcoes_Tsb_Localizar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Tsp_Barra_Opcoes_Tsb_Localizar.Name = "Tsp_Barra_Opcoes_Tsb_Localizar"
+        Me.Tsp_Barra_Opcoes_Tsb_Localizar.Size = New System.Drawing.Size(57, 51)
+        Me.Tsp_Barra_Opcoes_Tsb_Localizar.Text = "&Localizar"
+        Me.Tsp_Barra_Opcoes_Tsb_Localizar.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        '
+        'Tsp_Barra_Opcoes_Tsb_Imprimir
+        '
+        Me.Tsp_Barra_Opcoes_Tsb_Imprimir.Image = My.Resources.Resources.Impressora32x32
+        Me.Tsp_Barra_Opcoes_Tsb_Imprimir.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.Tsp_Barra_Opcoes_Tsb_Imprimir.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Tsp_Barra_Opcoes_Tsb_Imprimir.Name = "Tsp_Barra_Opcoes_Tsb_Imprimir"
+        Me.Tsp_Barra_Opcoes_Tsb_Imprimir.Size = New System.Drawing.Size(57, 51)
+        Me.Tsp_Barra_Opcoes_Tsb_Imprimir.Text = "&Imprimir"
+        Me.Tsp_Barra_Opcoes_Tsb_Imprimir.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        '
+        'Tsp_Barra_Opcoes_Tss_Separator2
+        '
+        Me.Tsp_Barra_Opcoes_Tss_Separator2.Name = "Tsp_Barra_Opcoes_Tss_Separator2"
+        Me.Tsp_Barra_Opcoes_Tss_Separator2.Size = New System.Drawing.Size(6, 54)
+        '
+        'Tsp_Barra_Opcoes_Tsb_Primeiro
+        '
+        Me.Tsp_Barra_Opcoes_Tsb_Primeiro.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.Tsp_Barra_Opcoes_Tsb_Primeiro.Image = My.Resources.Resources.seta_primeiro32x32
+        Me.Tsp_Barra_Opcoes_Tsb_Primeiro.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.Tsp_Barra_Opcoes_Tsb_Primeiro.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Tsp_Barra_Opcoes_Tsb_Primeiro.Name = "Tsp_Barra_Opcoes_Tsb_Primeiro"
+        Me.Tsp_Barra_Opcoes_Tsb_Primeiro.Size = New System.Drawing.Size(36, 51)
+        Me.Tsp_Barra_Opcoes_Tsb_Primeiro.Text = "P&rimeiro"
+        Me.Tsp_Barra_Opcoes_Tsb_Primeiro.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        '
+        'Tsp_Barra_Opcoes_Tsb_Anterior
+        '
+        Me.Tsp_Barra_Opcoes_Tsb_Anterior.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.Tsp_Barra_Opcoes_Tsb_Anterior.Image = My.Resources.Resources.seta_anterior32x32
+        Me.Tsp_Barra_Opcoes_Tsb_Anterior.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.Tsp_Barra_Opcoes_Tsb_Anterior.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Tsp_Barra_Opcoes_Tsb_Anterior.Name = "Tsp_Barra_Opcoes_Tsb_Anterior"
+        Me.Tsp_Barra_Opcoes_Tsb_Anterior.Size = New System.Drawing.Size(36, 51)
+        Me.Tsp_Barra_Opcoes_Tsb_Anterior.Text = "&Anterior"
+        Me.Tsp_Barra_Opcoes_Tsb_Anterior.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        '
+        'Tsp_Barra_Opcoes_Tsb_Proximo
+        '
+        Me.Tsp_Barra_Opcoes_Tsb_Proximo.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.Tsp_Barra_Opcoes_Tsb_Proximo.Image = My.Resources.Resources.seta_proximo32x32
+        Me.Tsp_Barra_Opcoes_Tsb_Proximo.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.Tsp_Barra_Opcoes_Tsb_Proximo.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Tsp_Barra_Opcoes_Tsb_Proximo.Name = "Tsp_Barra_Opcoes_Tsb_Proximo"
+        Me.Tsp_Barra_Opcoes_Tsb_Proximo.Size = New System.Drawing.Size(36, 51)
+        Me.Tsp_Barra_Opcoes_Tsb_Proximo.Text = "Pró&ximo"
+        Me.Tsp_Barra_Opcoes_Tsb_Proximo.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        '
+        'Tsp_Barra_Opcoes_Tsb_Ultimo
+        '
+        Me.Tsp_Barra_Opcoes_Tsb_Ultimo.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.Tsp_Barra_Opcoes_Tsb_Ultimo.Image = My.Resources.Resources.seta_ultimo32x32
+        Me.Tsp_Barra_Opcoes_Tsb_Ultimo.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.Tsp_Barra_Opcoes_Tsb_Ultimo.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Tsp_Barra_Opcoes_Tsb_Ultimo.Name = "Tsp_Barra_Opcoes_Tsb_Ultimo"
+        Me.Tsp_Barra_Opcoes_Tsb_Ultimo.Size = New System.Drawing.Size(36, 51)
+        Me.Tsp_Barra_Opcoes_Tsb_Ultimo.Text = "Úl&timo"
+        Me.Tsp_Barra_Opcoes_Tsb_Ultimo.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        '
+        'Tsp_Barra_Opcoes_Tss_Separator3
+        '
+        Me.Tsp_Barra_Opcoes_Tss_Separator3.Name = "Tsp_Barra_Opcoes_Tss_Separator3"
+        Me.Tsp_Barra_Opcoes_Tss_Separator3.Size = New System.Drawing.Size(6, 54)
+        '
+        'Tsp_Barra_Opcoes_Tsb_Fechar
+        '
+        Me.Tsp_Barra_Opcoes_Tsb_Fechar.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.Tsp_Barra_Opcoes_Tsb_Fechar.Image = My.Resources.Resources.home
+        Me.Tsp_Barra_Opcoes_Tsb_Fechar.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.Tsp_Barra_Opcoes_Tsb_Fechar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Tsp_Barra_Opcoes_Tsb_Fechar.Name = "Tsp_Barra_Opcoes_Tsb_Fechar"
+        Me.Tsp_Barra_Opcoes_Tsb_Fechar.Size = New System.Drawing.Size(46, 51)
+        Me.Tsp_Barra_Opcoes_Tsb_Fechar.Text = "&Fechar"
+        Me.Tsp_Barra_Opcoes_Tsb_Fechar.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        '
+        'Sts_Barra_Situacao
+        '
+        Me.Sts_Barra_Situacao.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Sts_Barra_Situacao_Tssl_Data_Cadastro, Me.Sts_Barra_Situacao_Tssl_Ultima_Movimentacao, Me.Sts_Barra_Situacao_Tssl_Usuario_Data})
+        Me.Sts_Barra_Situacao.Location = New System.Drawing.Point(0, 325)
+        Me.Sts_Barra_Situacao.Name = "Sts_Barra_Situacao"
+        Me.Sts_Barra_Situacao.Size = New System.Drawing.Size(846, 22)
+        Me.Sts_Barra_Situacao.TabIndex = 2
+        Me.Sts_Barra_Situacao.Text = "StatusStrip1"
+        '
+        'Sts_Barra_Situacao_Tssl_Data_Cadastro
+        '
+        Me.Sts_Barra_Situacao_Tssl_Data_Cadastro.Name = "Sts_Barra_Situacao_Tssl_Data_Cadastro"
+        Me.Sts_Barra_Situacao_Tssl_Data_Cadastro.Size = New System.Drawing.Size(140, 17)
+        Me.Sts_Barra_Situacao_Tssl_Data_Cadastro.Text = "Cadastrado em:__/__/____"
+        '
+        'Sts_Barra_Situacao_Tssl_Ultima_Movimentacao
+        '
+        Me.Sts_Barra_Situacao_Tssl_Ultima_Movimentacao.Name = "Sts_Barra_Situacao_Tssl_Ultima_Movimentacao"
+        Me.Sts_Barra_Situacao_Tssl_Ultima_Movimentacao.Size = New System.Drawing.Size(128, 17)
+        Me.Sts_Barra_Situacao_Tssl_Ultima_Movimentacao.Text = "Última Movimentação:"
+        '
+        'Sts_Barra_Situacao_Tssl_Usuario_Data
+        '
+        Me.Sts_Barra_Situacao_Tssl_Usuario_Data.Name = "Sts_Barra_Situacao_Tssl_Usuario_Data"
+        Me.Sts_Barra_Situacao_Tssl_Usuario_Data.Size = New System.Drawing.Size(0, 17)
+        '
+        'Gbx_Dados
+        '
+        Me.Gbx_Dados.Controls.Add(Me.Chk_Ativo)
+        Me.Gbx_Dados.Controls.Add(Me.Txt_Sigla)
+        Me.Gbx_Dados.Controls.Add(Me.Lbl_Sigla)
+        Me.Gbx_Dados.Controls.Add(Me.Pbx_Logo_Marca)
+        Me.Gbx_Dados.Controls.Add(Me.Pbx_Imagem_Tras)
+        Me.Gbx_Dados.Controls.Add(Me.Pbx_Imagem_Frente)
+        Me.Gbx_Dados.Controls.Add(Me.Pbx_Imagem_Lado)
+        Me.Gbx_Dados.Controls.Add(Me.Btn_Reg_Ult_Tipo_Marca_Veiculo)
+        Me.Gbx_Dados.Controls.Add(Me.Btn_Reg_Pri_Tipo_Marca_Veiculo)
+        Me.Gbx_Dados.Controls.Add(Me.Btn_Reg_Prox_Tipo_Marca_Veiculo)
+        Me.Gbx_Dados.Controls.Add(Me.Btn_Reg_Ant_Tipo_Marca_Veiculo)
+        Me.Gbx_Dados.Controls.Add(Me.Btn_Cadastro_Tipo_Marca_Veiculo)
+        Me.Gbx_Dados.Controls.Add(Me.Txt_Sg_Tipo_Marca_Veiculo)
+        Me.Gbx_Dados.Controls.Add(Me.Txt_Ds_Tipo_Marca_Veiculo)
+        Me.Gbx_Dados.Controls.Add(Me.Btn_Localiza_Tipo_Marca_Veiculo)
+        Me.Gbx_Dados.Controls.Add(Me.Txt_Id_Tipo_Marca_Veiculo)
+        Me.Gbx_Dados.Controls.Add(Me.Txt_Descricao)
+        Me.Gbx_Dados.Controls.Add(Me.Lbl_Descricao)
+        Me.Gbx_Dados.Controls.Add(Me.Txt_Id)
+        Me.Gbx_Dados.Controls.Add(Me.Lbl_Id)
+        Me.Gbx_Dados.Controls.Add(Me.Lbl_Tipo_Marca_Veiculo)
+        Me.Gbx_Dados.Controls.Add(Me.Lbl_Imagem_Tras)
+        Me.Gbx_Dados.Controls.Add(Me.Lbl_Imagem_Lado)
+        Me.Gbx_Dados.Controls.Add(Me.Lbl_Imagem_Frente)
+        Me.Gbx_Dados.Controls.Add(Me.Lbl_Logo_Marca)
+        Me.Gbx_Dados.Location = New System.Drawing.Point(7, 57)
+        Me.Gbx_Dados.Name = "Gbx_Dados"
+        Me.Gbx_Dados.Size = New System.Drawing.Size(829, 267)
+        Me.Gbx_Dados.TabIndex = 1
+        Me.Gbx_Dados.TabStop = False
+        Me.Gbx_Dados.Text = "Dados dos Tipos de Uso do Veículo"
+        '
+        'Chk_Ativo
+        '
+        Me.Chk_Ativo.AutoSize = True
+        Me.Chk_Ativo.CheckAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Chk_Ativo.Checked = True
+        Me.Chk_Ativo.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.Chk_Ativo.Enabled = False
+        Me.Chk_Ativo.Location = New System.Drawing.Point(766, 19)
+        Me.Chk_Ativo.Name = "Chk_Ativo"
+        Me.Chk_Ativo.Size = New System.Drawing.Size(57, 19)
+        Me.Chk_Ativo.TabIndex = 2
+        Me.Chk_Ativo.TabStop = False
+        Me.Chk_Ativo.Text = "Ativo:"
+        Me.Chk_Ativo.UseVisualStyleBackColor = True
+        '
+        'Txt_Sigla
+        '
+        Me.Txt_Sigla.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.Txt_Sigla.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txt_Sigla.Location = New System.Drawing.Point(73, 80)
+        Me.Txt_Sigla.MaxLength = 20
+        Me.Txt_Sigla.Name = "Txt_Sigla"
+        Me.Txt_Sigla.Size = New System.Drawing.Size(228, 23)
+        Me.Txt_Sigla.TabIndex = 14
+        '
+        'Lbl_Sigla
+        '
+        Me.Lbl_Sigla.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Lbl_Sigla.AutoSize = True
+        Me.Lbl_Sigla.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lbl_Sigla.Location = New System.Drawing.Point(6, 84)
+        Me.Lbl_Sigla.Name = "Lbl_Sigla"
+        Me.Lbl_Sigla.Size = New System.Drawing.Size(35, 15)
+        Me.Lbl_Sigla.TabIndex = 13
+        Me.Lbl_Sigla.Text = "Sigla:"
+        Me.Lbl_Sigla.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Pbx_Logo_Marca
+        '
+        Me.Pbx_Logo_Marca.BackColor = System.Drawing.SystemColors.Window
+        Me.Pbx_Logo_Marca.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Pbx_Logo_Marca.Location = New System.Drawing.Point(17, 161)
+        Me.Pbx_Logo_Marca.Name = "Pbx_Logo_Marca"
+        Me.Pbx_Logo_Marca.Size = New System.Drawing.Size(130, 98)
+        Me.Pbx_Logo_Marca.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.Pbx_Logo_Marca.TabIndex = 45
+        Me.Pbx_Logo_Marca.TabStop = False
+        '
+        'Pbx_Imagem_Tras
+        '
+        Me.Pbx_Imagem_Tras.BackColor = System.Drawing.SystemColors.Window
+        Me.Pbx_Imagem_Tras.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Pbx_Imagem_Tras.Location = New System.Drawing.Point(659, 161)
+        Me.Pbx_Imagem_Tras.Name = "Pbx_Imagem_Tras"
+        Me.Pbx_Imagem_Tras.Size = New System.Drawing.Size(130, 98)
+        Me.Pbx_Imagem_Tras.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.Pbx_Imagem_Tras.TabIndex = 48
+        Me.Pbx_Imagem_Tras.TabStop = False
+        Me.Ttp_TextoAjuda.SetToolTip(Me.Pbx_Imagem_Tras, "Duplo Clique para Carregar uma Imagem Traseira")
+        '
+        'Pbx_Imagem_Frente
+        '
+        Me.Pbx_Imagem_Frente.BackColor = System.Drawing.SystemColors.Window
+        Me.Pbx_Imagem_Frente.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Pbx_Imagem_Frente.Location = New System.Drawing.Point(198, 161)
+        Me.Pbx_Imagem_Frente.Name = "Pbx_Imagem_Frente"
+        Me.Pbx_Imagem_Frente.Size = New System.Drawing.Size(130, 98)
+        Me.Pbx_Imagem_Frente.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.Pbx_Imagem_Frente.TabIndex = 46
+        Me.Pbx_Imagem_Frente.TabStop = False
+        Me.Ttp_TextoAjuda.SetToolTip(Me.Pbx_Imagem_Frente, "Duplo Clique para Carregar uma Imagem de Frente")
+        '
+        'Pbx_Imagem_Lado
+        '
+        Me.Pbx_Imagem_Lado.BackColor = System.Drawing.SystemColors.Window
+        Me.Pbx_Imagem_Lado.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Pbx_Imagem_Lado.Location = New System.Drawing.Point(334, 161)
+        Me.Pbx_Imagem_Lado.Name = "Pbx_Imagem_Lado"
+        Me.Pbx_Imagem_Lado.Size = New System.Drawing.Size(319, 98)
+        Me.Pbx_Imagem_Lado.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.Pbx_Imagem_Lado.TabIndex = 47
+        Me.Pbx_Imagem_Lado.TabStop = False
+        Me.Ttp_TextoAjuda.SetToolTip(Me.Pbx_Imagem_Lado, "Duplo Clique para Carregar uma Imagem Lateral")
+        '
+        'Btn_Reg_Ult_Tipo_Marca_Veiculo
+        '
+        Me.Btn_Reg_Ult_Tipo_Marca_Veiculo.Image = My.Resources.Resources.seta_ultimo
+        Me.Btn_Reg_Ult_Tipo_Marca_Veiculo.Location = New System.Drawing.Point(297, 51)
+        Me.Btn_Reg_Ult_Tipo_Marca_Veiculo.Name = "Btn_Reg_Ult_Tipo_Marca_Veiculo"
+        Me.Btn_Reg_Ult_Tipo_Marca_Veiculo.Size = New System.Drawing.Size(23, 23)
+        Me.Btn_Reg_Ult_Tipo_Marca_Veiculo.TabIndex = 9
+        Me.Btn_Reg_Ult_Tipo_Marca_Veiculo.TabStop = False
+        Me.Ttp_TextoAjuda.SetToolTip(Me.Btn_Reg_Ult_Tipo_Marca_Veiculo, "Último Registro")
+        Me.Btn_Reg_Ult_Tipo_Marca_Veiculo.UseVisualStyleBackColor = True
+        '
+        'Btn_Reg_Pri_Tipo_Marca_Veiculo
+        '
+        Me.Btn_Reg_Pri_Tipo_Marca_Veiculo.Image = My.Resources.Resources.seta_primeiro
+        Me.Btn_Reg_Pri_Tipo_Marca_Veiculo.Location = New System.Drawing.Point(228, 51)
+        Me.Btn_Reg_Pri_Tipo_Marca_Veiculo.Name = "Btn_Reg_Pri_Tipo_Marca_Veiculo"
+        Me.Btn_Reg_Pri_Tipo_Marca_Veiculo.Size = New System.Drawing.Size(23, 23)
+        Me.Btn_Reg_Pri_Tipo_Marca_Veiculo.TabIndex = 6
+        Me.Btn_Reg_Pri_Tipo_Marca_Veiculo.TabStop = False
+        Me.Ttp_TextoAjuda.SetToolTip(Me.Btn_Reg_Pri_Tipo_Marca_Veiculo, "Primeiro Registro")
+        Me.Btn_Reg_Pri_Tipo_Marca_Veiculo.UseVisualStyleBackColor = True
+        '
+        'Btn_Reg_Prox_Tipo_Marca_Veiculo
+        '
+        Me.Btn_Reg_Prox_Tipo_Marca_Veiculo.Image = My.Resources.Resources.seta_proximo
+        Me.Btn_Reg_Prox_Tipo_Marca_Veiculo.Location = New System.Drawing.Point(274, 51)
+        Me.Btn_Reg_Prox_Tipo_Marca_Veiculo.Name = "Btn_Reg_Prox_Tipo_Marca_Veiculo"
+        Me.Btn_Reg_Prox_Tipo_Marca_Veiculo.Size = New System.Drawing.Size(23, 23)
+        Me.Btn_Reg_Prox_Tipo_Marca_Veiculo.TabIndex = 8
+        Me.Btn_Reg_Prox_Tipo_Marca_Veiculo.TabStop = False
+        Me.Ttp_TextoAjuda.SetToolTip(Me.Btn_Reg_Prox_Tipo_Marca_Veiculo, "Próximo Registro")
+        Me.Btn_Reg_Prox_Tipo_Marca_Veiculo.UseVisualStyleBackColor = True
+        '
+        'Btn_Reg_Ant_Tipo_Marca_Veiculo
+        '
+        Me.Btn_Reg_Ant_Tipo_Marca_Veiculo.Image = My.Resources.Resources.seta_anterior
+        Me.Btn_Reg_Ant_Tipo_Marca_Veiculo.Location = New System.Drawing.Point(251, 51)
+        Me.Btn_Reg_Ant_Tipo_Marca_Veiculo.Name = "Btn_Reg_Ant_Tipo_Marca_Veiculo"
+        Me.Btn_Reg_Ant_Tipo_Marca_Veiculo.Size = New System.Drawing.Size(23, 23)
+        Me.Btn_Reg_Ant_Tipo_Marca_Veiculo.TabIndex = 7
+        Me.Btn_Reg_Ant_Tipo_Marca_Veiculo.TabStop = False
+        Me.Ttp_TextoAjuda.SetToolTip(Me.Btn_Reg_Ant_Tipo_Marca_Veiculo, "Registro Anterior")
+        Me.Btn_Reg_Ant_Tipo_Marca_Veiculo.UseVisualStyleBackColor = True
+        '
+        'Btn_Cadastro_Tipo_Marca_Veiculo
+        '
+        Me.Btn_Cadastro_Tipo_Marca_Veiculo.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_Cadastro_Tipo_Marca_Veiculo.Image = My.Resources.Resources.add1
+        Me.Btn_Cadastro_Tipo_Marca_Veiculo.Location = New System.Drawing.Point(320, 51)
+        Me.Btn_Cadastro_Tipo_Marca_Veiculo.Name = "Btn_Cadastro_Tipo_Marca_Veiculo"
+        Me.Btn_Cadastro_Tipo_Marca_Veiculo.Size = New System.Drawing.Size(23, 23)
+        Me.Btn_Cadastro_Tipo_Marca_Veiculo.TabIndex = 10
+        Me.Btn_Cadastro_Tipo_Marca_Veiculo.TabStop = False
+        Me.Ttp_TextoAjuda.SetToolTip(Me.Btn_Cadastro_Tipo_Marca_Veiculo, "Cadastro")
+        Me.Btn_Cadastro_Tipo_Marca_Veiculo.UseVisualStyleBackColor = True
+        '
+        'Txt_Sg_Tipo_Marca_Veiculo
+        '
+        Me.Txt_Sg_Tipo_Marca_Veiculo.BackColor = System.Drawing.SystemColors.Control
+        Me.Txt_Sg_Tipo_Marca_Veiculo.Enabled = False
+        Me.Txt_Sg_Tipo_Marca_Veiculo.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txt_Sg_Tipo_Marca_Veiculo.Location = New System.Drawing.Point(345, 51)
+        Me.Txt_Sg_Tipo_Marca_Veiculo.MaxLength = 3
+        Me.Txt_Sg_Tipo_Marca_Veiculo.Name = "Txt_Sg_Tipo_Marca_Veiculo"
+        Me.Txt_Sg_Tipo_Marca_Veiculo.Size = New System.Drawing.Size(42, 23)
+        Me.Txt_Sg_Tipo_Marca_Veiculo.TabIndex = 11
+        Me.Txt_Sg_Tipo_Marca_Veiculo.TabStop = False
+        Me.Txt_Sg_Tipo_Marca_Veiculo.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Txt_Ds_Tipo_Marca_Veiculo
+        '
+        Me.Txt_Ds_Tipo_Marca_Veiculo.BackColor = System.Drawing.SystemColors.Control
+        Me.Txt_Ds_Tipo_Marca_Veiculo.Enabled = False
+        Me.Txt_Ds_Tipo_Marca_Veiculo.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txt_Ds_Tipo_Marca_Veiculo.Location = New System.Drawing.Point(393, 51)
+        Me.Txt_Ds_Tipo_Marca_Veiculo.MaxLength = 255
+        Me.Txt_Ds_Tipo_Marca_Veiculo.Name = "Txt_Ds_Tipo_Marca_Veiculo"
+        Me.Txt_Ds_Tipo_Marca_Veiculo.Size = New System.Drawing.Size(430, 23)
+        Me.Txt_Ds_Tipo_Marca_Veiculo.TabIndex = 12
+        Me.Txt_Ds_Tipo_Marca_Veiculo.TabStop = False
+        '
+        'Btn_Localiza_Tipo_Marca_Veiculo
+        '
+        Me.Btn_Localiza_Tipo_Marca_Veiculo.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_Localiza_Tipo_Marca_Veiculo.Image = My.Resources.Resources.search1
+        Me.Btn_Localiza_Tipo_Marca_Veiculo.Location = New System.Drawing.Point(205, 51)
+        Me.Btn_Localiza_Tipo_Marca_Veiculo.Name = "Btn_Localiza_Tipo_Marca_Veiculo"
+        Me.Btn_Localiza_Tipo_Marca_Veiculo.Size = New System.Drawing.Size(23, 23)
+        Me.Btn_Localiza_Tipo_Marca_Veiculo.TabIndex = 5
+        Me.Btn_Localiza_Tipo_Marca_Veiculo.TabStop = False
+        Me.Ttp_TextoAjuda.SetToolTip(Me.Btn_Localiza_Tipo_Marca_Veiculo, "Localiza")
+        Me.Btn_Localiza_Tipo_Marca_Veiculo.UseVisualStyleBackColor = True
+        '
+        'Txt_Id_Tipo_Marca_Veiculo
+        '
+        Me.Txt_Id_Tipo_Marca_Veiculo.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txt_Id_Tipo_Marca_Veiculo.Location = New System.Drawing.Point(73, 51)
+        Me.Txt_Id_Tipo_Marca_Veiculo.MaxLength = 20
+        Me.Txt_Id_Tipo_Marca_Veiculo.Name = "Txt_Id_Tipo_Marca_Veiculo"
+        Me.Txt_Id_Tipo_Marca_Veiculo.Size = New System.Drawing.Size(130, 23)
+        Me.Txt_Id_Tipo_Marca_Veiculo.TabIndex = 4
+        Me.Txt_Id_Tipo_Marca_Veiculo.Text = "0"
+        Me.Txt_Id_Tipo_Marca_Veiculo.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Txt_Descricao
+        '
+        Me.Txt_Descricao.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txt_Descricao.Location = New System.Drawing.Point(73, 109)
+        Me.Txt_Descricao.MaxLength = 255
+        Me.Txt_Descricao.Name = "Txt_Descricao"
+        Me.Txt_Descricao.Size = New System.Drawing.Size(750, 23)
+        Me.Txt_Descricao.TabIndex = 16
+        '
+        'Lbl_Descricao
+        '
+        Me.Lbl_Descricao.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Lbl_Descricao.AutoSize = True
+        Me.Lbl_Descricao.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lbl_Descricao.Location = New System.Drawing.Point(6, 113)
+        Me.Lbl_Descricao.Name = "Lbl_Descricao"
+        Me.Lbl_Descricao.Size = New System.Drawing.Size(61, 15)
+        Me.Lbl_Descricao.TabIndex = 15
+        Me.Lbl_Descricao.Text = "Descrição:"
+        Me.Lbl_Descricao.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Txt_Id
+        '
+        Me.Txt_Id.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Txt_Id.Location = New System.Drawing.Point(73, 20)
+        Me.Txt_Id.MaxLength = 20
+        Me.Txt_Id.Name = "Txt_Id"
+        Me.Txt_Id.Size = New System.Drawing.Size(130, 23)
+        Me.Txt_Id.TabIndex = 1
+        Me.Txt_Id.Text = "0"
+        Me.Txt_Id.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Lbl_Id
+        '
+        Me.Lbl_Id.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Lbl_Id.AutoSize = True
+        Me.Lbl_Id.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lbl_Id.Location = New System.Drawing.Point(6, 23)
+        Me.Lbl_Id.Name = "Lbl_Id"
+        Me.Lbl_Id.Size = New System.Drawing.Size(49, 15)
+        Me.Lbl_Id.TabIndex = 0
+        Me.Lbl_Id.Text = "Código:"
+        Me.Lbl_Id.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Lbl_Tipo_Marca_Veiculo
+        '
+        Me.Lbl_Tipo_Marca_Veiculo.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Lbl_Tipo_Marca_Veiculo.AutoSize = True
+        Me.Lbl_Tipo_Marca_Veiculo.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lbl_Tipo_Marca_Veiculo.Location = New System.Drawing.Point(6, 55)
+        Me.Lbl_Tipo_Marca_Veiculo.Name = "Lbl_Tipo_Marca_Veiculo"
+        Me.Lbl_Tipo_Marca_Veiculo.Size = New System.Drawing.Size(43, 15)
+        Me.Lbl_Tipo_Marca_Veiculo.TabIndex = 3
+        Me.Lbl_Tipo_Marca_Veiculo.Text = "Marca:"
+        Me.Lbl_Tipo_Marca_Veiculo.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Lbl_Imagem_Tras
+        '
+        Me.Lbl_Imagem_Tras.BackColor = System.Drawing.SystemColors.Info
+        Me.Lbl_Imagem_Tras.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Lbl_Imagem_Tras.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lbl_Imagem_Tras.Location = New System.Drawing.Point(659, 141)
+        Me.Lbl_Imagem_Tras.Name = "Lbl_Imagem_Tras"
+        Me.Lbl_Imagem_Tras.Size = New System.Drawing.Size(130, 21)
+        Me.Lbl_Imagem_Tras.TabIndex = 20
+        Me.Lbl_Imagem_Tras.Text = "Traseira"
+        Me.Lbl_Imagem_Tras.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Lbl_Imagem_Lado
+        '
+        Me.Lbl_Imagem_Lado.BackColor = System.Drawing.SystemColors.Info
+        Me.Lbl_Imagem_Lado.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Lbl_Imagem_Lado.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lbl_Imagem_Lado.Location = New System.Drawing.Point(334, 141)
+        Me.Lbl_Imagem_Lado.Name = "Lbl_Imagem_Lado"
+        Me.Lbl_Imagem_Lado.Size = New System.Drawing.Size(319, 21)
+        Me.Lbl_Imagem_Lado.TabIndex = 19
+        Me.Lbl_Imagem_Lado.Text = "Lateral"
+        Me.Lbl_Imagem_Lado.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Lbl_Imagem_Frente
+        '
+        Me.Lbl_Imagem_Frente.BackColor = System.Drawing.SystemColors.Info
+        Me.Lbl_Imagem_Frente.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Lbl_Imagem_Frente.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lbl_Imagem_Frente.Location = New System.Drawing.Point(198, 141)
+        Me.Lbl_Imagem_Frente.Name = "Lbl_Imagem_Frente"
+        Me.Lbl_Imagem_Frente.Size = New System.Drawing.Size(130, 21)
+        Me.Lbl_Imagem_Frente.TabIndex = 18
+        Me.Lbl_Imagem_Frente.Text = "Frente"
+        Me.Lbl_Imagem_Frente.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Lbl_Logo_Marca
+        '
+        Me.Lbl_Logo_Marca.BackColor = System.Drawing.SystemColors.Info
+        Me.Lbl_Logo_Marca.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Lbl_Logo_Marca.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lbl_Logo_Marca.Location = New System.Drawing.Point(17, 141)
+        Me.Lbl_Logo_Marca.Name = "Lbl_Logo_Marca"
+        Me.Lbl_Logo_Marca.Size = New System.Drawing.Size(130, 21)
+        Me.Lbl_Logo_Marca.TabIndex = 17
+        Me.Lbl_Logo_Marca.Text = "Logo Marca"
+        Me.Lbl_Logo_Marca.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Ttp_TextoAjuda
+        '
+        Me.Ttp_TextoAjuda.AutoPopDelay = 5000
+        Me.Ttp_TextoAjuda.InitialDelay = 1000
+        Me.Ttp_TextoAjuda.ReshowDelay = 500
+        Me.Ttp_TextoAjuda.ShowAlways = True
+        '
+        'Ofd_Imagens
+        '
+        Me.Ofd_Imagens.FileName = "OpenFileDialog_Imagens"
+        '
+        'Tsp_Barra_Opcoes_Tss_Separator4
+        '
+        Me.Tsp_Barra_Opcoes_Tss_Separator4.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.Tsp_Barra_Opcoes_Tss_Separator4.Name = "Tsp_Barra_Opcoes_Tss_Separator4"
+        Me.Tsp_Barra_Opcoes_Tss_Separator4.Size = New System.Drawing.Size(6, 54)
+        '
+        'Tsp_Barra_Opcoes_Tsb_Padrao
+        '
+        Me.Tsp_Barra_Opcoes_Tsb_Padrao.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.Tsp_Barra_Opcoes_Tsb_Padrao.Image = My.Resources.Resources.start32x32
+        Me.Tsp_Barra_Opcoes_Tsb_Padrao.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.Tsp_Barra_Opcoes_Tsb_Padrao.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Tsp_Barra_Opcoes_Tsb_Padrao.Name = "Tsp_Barra_Opcoes_Tsb_Padrao"
+        Me.Tsp_Barra_Opcoes_Tsb_Padrao.Size = New System.Drawing.Size(48, 51)
+        Me.Tsp_Barra_Opcoes_Tsb_Padrao.Text = "&Padrão"
+        Me.Tsp_Barra_Opcoes_Tsb_Padrao.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        '
+        'Frm_Cadastro_Tipo_Modelo_Veiculo
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(846, 347)
+        Me.Controls.Add(Me.Gbx_Dados)
+        Me.Controls.Add(Me.Sts_Barra_Situacao)
+        Me.Controls.Add(Me.Tsp_Barra_Opcoes)
+        Me.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "Frm_Cadastro_Tipo_Modelo_Veiculo"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Cadastro do Tipo da Modelo do Veículo"
+        Me.Tsp_Barra_Opcoes.ResumeLayout(False)
+        Me.Tsp_Barra_Opcoes.PerformLayout()
+        Me.Sts_Barra_Situacao.ResumeLayout(False)
+        Me.Sts_Barra_Situacao.PerformLayout()
+        Me.Gbx_Dados.ResumeLayout(False)
+        Me.Gbx_Dados.PerformLayout()
+        CType(Me.Pbx_Logo_Marca, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Pbx_Imagem_Tras, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Pbx_Imagem_Frente, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Pbx_Imagem_Lado, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Tsp_Barra_Opcoes As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tsp_Barra_Opcoes_Tsb_Novo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tsp_Barra_Opcoes_Tsb_Salvar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tsp_Barra_Opcoes_Tsb_Excluir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tsp_Barra_Opcoes_Tss_Separator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Tsp_Barra_Opcoes_Tsb_Localizar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tsp_Barra_Opcoes_Tss_Separator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Tsp_Barra_Opcoes_Tsb_Primeiro As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tsp_Barra_Opcoes_Tsb_Anterior As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tsp_Barra_Opcoes_Tsb_Proximo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tsp_Barra_Opcoes_Tsb_Ultimo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tsp_Barra_Opcoes_Tss_Separator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Tsp_Barra_Opcoes_Tsb_Fechar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Sts_Barra_Situacao As System.Windows.Forms.StatusStrip
+    Friend WithEvents Sts_Barra_Situacao_Tssl_Data_Cadastro As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Sts_Barra_Situacao_Tssl_Ultima_Movimentacao As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Sts_Barra_Situacao_Tssl_Usuario_Data As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Gbx_Dados As System.Windows.Forms.GroupBox
+    Friend WithEvents Chk_Ativo As System.Windows.Forms.CheckBox
+    Friend WithEvents Txt_Descricao As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Descricao As System.Windows.Forms.Label
+    Friend WithEvents Txt_Sigla As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Sigla As System.Windows.Forms.Label
+    Friend WithEvents Txt_Id As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Id As System.Windows.Forms.Label
+    Friend WithEvents Ttp_TextoAjuda As System.Windows.Forms.ToolTip
+    Friend WithEvents Btn_Reg_Ult_Tipo_Marca_Veiculo As System.Windows.Forms.Button
+    Friend WithEvents Btn_Reg_Pri_Tipo_Marca_Veiculo As System.Windows.Forms.Button
+    Friend WithEvents Btn_Reg_Prox_Tipo_Marca_Veiculo As System.Windows.Forms.Button
+    Friend WithEvents Btn_Reg_Ant_Tipo_Marca_Veiculo As System.Windows.Forms.Button
+    Friend WithEvents Btn_Cadastro_Tipo_Marca_Veiculo As System.Windows.Forms.Button
+    Friend WithEvents Txt_Sg_Tipo_Marca_Veiculo As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Tipo_Marca_Veiculo As System.Windows.Forms.Label
+    Friend WithEvents Txt_Ds_Tipo_Marca_Veiculo As System.Windows.Forms.TextBox
+    Friend WithEvents Btn_Localiza_Tipo_Marca_Veiculo As System.Windows.Forms.Button
+    Friend WithEvents Txt_Id_Tipo_Marca_Veiculo As System.Windows.Forms.TextBox
+    Friend WithEvents Pbx_Imagem_Tras As System.Windows.Forms.PictureBox
+    Friend WithEvents Pbx_Imagem_Frente As System.Windows.Forms.PictureBox
+    Friend WithEvents Pbx_Imagem_Lado As System.Windows.Forms.PictureBox
+    Friend WithEvents Ofd_Imagens As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Pbx_Logo_Marca As System.Windows.Forms.PictureBox
+    Friend WithEvents Lbl_Imagem_Tras As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Imagem_Lado As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Imagem_Frente As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Logo_Marca As System.Windows.Forms.Label
+    Friend WithEvents Tsp_Barra_Opcoes_Tsb_Imprimir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tsp_Barra_Opcoes_Tss_Separator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Tsp_Barra_Opcoes_Tsb_Padrao As System.Windows.Forms.ToolStripButton
+End Class
