@@ -1,0 +1,105 @@
+Imports System.Drawing.Printing
+Imports Falcon_Dic
+Imports Falcon_Sup.Clas_Main
+
+Namespace Global.Falcon_Rel
+
+    ''' <summary>
+    ''' Reports of the registration forms, drawn on a PrintDocument shown in a print preview.
+    ''' </summary>
+    Public Module mod_Impressao
+
+        ''' <summary>
+        ''' Prints the record loaded in the form: its title, then each bound field's label and
+        ''' value (a sub-table's id, sigla and description on one line). Layout 1 is the only one.
+        ''' </summary>
+        Public Sub Print_Cadastro_Falcon_Tipo_Modelo(ByVal Form As Form, ByVal Table As String, ByVal Model As Integer)
+
+            Dim ltxt_Id As Control = Form.Controls.Find("Txt_Id", True).FirstOrDefault
+            If ltxt_Id Is Nothing OrElse Not IsNumeric(ltxt_Id.Text) OrElse CDbl(ltxt_Id.Text) <= 0 Then
+                MessageBox.Show("Nenhum registro carregado para imprimir.", Default_MessageBox_System, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            End If
+
+            Dim lstr_Table As String = Table.Replace("`", "")
+            Dim ldic_Lines As New Dictionary(Of String, List(Of String))
+
+            Try
+                'Campos na ordem em que aparecem no formulário
+                For Each lctrl As Control In Get_Fields_Control(Form, If(Valid_Table_Exists("vw_" & lstr_Table), "vw_" & lstr_Table, lstr_Table)).OrderBy(Function(c) Form.PointToClient(c.PointToScreen(Point.Empty)).Y).ThenBy(Function(c) Form.PointToClient(c.PointToScreen(Point.Empty)).X)
+                    If TypeOf lctrl Is PictureBox Then Continue For
+                    Dim lstr_Label As String = Get_Label(Form, lctrl)
+                    If Not ldic_Lines.ContainsKey(lstr_Label) Then ldic_Lines(lstr_Label) = New List(Of String)
+                    If TypeOf lctrl Is CheckBox Then
+                        ldic_Lines(lstr_Label).Add(If(CType(lctrl, CheckBox).Checked, "Sim", "Não"))
+                    ElseIf TypeOf lctrl Is DateTimePicker Then
+                        ldic_Lines(lstr_Label).Add(CType(lctrl, DateTimePicker).Value.ToString("dd/MM/yyyy"))
+                    Else
+                        ldic_Lines(lstr_Label).Add(lctrl.Text)
+                    End If
+                Next
+            Catch ex As Exception
+                Show_Error(ex)
+                Exit Sub
+            End Try
+
+            Print_Lines(Form, ldic_Lines.Select(Function(l) l.Key & ": " & String.Join(" - ", l.Value)).ToList)
+
+        End Sub
+
+        ''' <summary>
+        ''' Prints the table's records (id, sigla, description, active) by id.
+        ''' </summary>
+        Public Sub Imprimir_Listagem_Cadastros(ByVal Form As Form, ByVal Integracao As Integracao, ByVal Table As String, ByVal Criterion As String, ByVal Only_Active As Boolean)
+
+            Dim ltbl As DataTable
+            Try
+                ltbl = Get_Table("SELECT `id`, `sigla`, `descricao`, `ativo` FROM `" & Table.Replace("`", "") & "` WHERE 1 = 1" & If(Only_Active, " AND `ativo` = 1", "") &
+                                 If(Criterion.Trim.Length > 0, " AND (" & Criterion & ")", "") & " ORDER BY `id`")
+            Catch ex As Exception
+                Show_Error(ex)
+                Exit Sub
+            End Try
+
+            Dim lstr_Lines As New List(Of String) From {"Código".PadRight(10) & "Sigla".PadRight(22) & "Descrição".PadRight(50) & "Ativo"}
+            For Each lrow As DataRow In ltbl.Rows
+                lstr_Lines.Add(CStr(lrow("id")).PadRight(10) & CStr(lrow("sigla")).PadRight(22) & Strings.Left(CStr(lrow("descricao")), 48).PadRight(50) & If(CBool(lrow("ativo")), "Sim", "Não"))
+            Next
+
+            Print_Lines(Form, lstr_Lines)
+
+        End Sub
+
+        ''' <summary>
+        ''' Shows the form's title and the lines, page after page, in a print preview.
+        ''' </summary>
+        Private Sub Print_Lines(ByVal Form As Form, ByVal Lines As List(Of String))
+
+            Dim lint_Line As Integer = 0
+
+            Using ldoc As New PrintDocument With {.DocumentName = Form.Text},
+                  lfnt As New Font(FontFamily.GenericMonospace, 9),
+                  lfnt_Title As New Font(FontFamily.GenericSansSerif, 14, FontStyle.Bold),
+                  ldlg As New PrintPreviewDialog With {.Name = "Ppd_Impressao", .Document = ldoc}
+
+                AddHandler ldoc.BeginPrint, Sub() lint_Line = 0
+                AddHandler ldoc.PrintPage, Sub(s, e)
+                                               Dim lsng_Y As Single = e.MarginBounds.Top
+                                               e.Graphics.DrawString(Form.Text, lfnt_Title, Brushes.Black, e.MarginBounds.Left, lsng_Y)
+                                               lsng_Y += lfnt_Title.GetHeight(e.Graphics) * 2
+                                               While lint_Line < Lines.Count AndAlso lsng_Y + lfnt.GetHeight(e.Graphics) <= e.MarginBounds.Bottom
+                                                   e.Graphics.DrawString(Lines(lint_Line), lfnt, Brushes.Black, e.MarginBounds.Left, lsng_Y)
+                                                   lsng_Y += lfnt.GetHeight(e.Graphics)
+                                                   lint_Line += 1
+                                               End While
+                                               e.HasMorePages = lint_Line < Lines.Count
+                                           End Sub
+
+                ldlg.ShowDialog(Form)
+            End Using
+
+        End Sub
+
+    End Module
+
+End Namespace
