@@ -81,6 +81,10 @@ Partial Public Class Frm_Cadastro_Veiculo
             End If
         End If
 
+        'Campos que dependem de tabelas de outros módulos
+        Rule_DB_Vehicle()
+        Rule_Patrimony()
+
         'Desabilita troca de política 
         If Me.istr_Criterion_Owner.Trim.Length = 0 Then
             ' Without an owner criterion the toolbar follows the default rule. A form opened with
@@ -210,6 +214,9 @@ Partial Public Class Frm_Cadastro_Veiculo
             Me.Txt_Km_Atual.ReadOnly = True
             Me.Txt_Km_Atual.BackColor = System.Drawing.SystemColors.Info
         Else
+
+            'Inicializa campos com valores padrões
+            Initialize_Value_Default()
 
             'Foca primeiro controle no modo edição 
             If Txt_Sigla.Enabled Then Txt_Sigla.Focus()
@@ -724,6 +731,13 @@ Partial Public Class Frm_Cadastro_Veiculo
             End If
             Rule_Mark_Model()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Control --> Field Id Owner (the patrimony field follows it, record loads included)
+    ''' </summary>
+    Private Sub Txt_Id_Veiculo_Proprietario_TextChanged(sender As Object, e As EventArgs) Handles Txt_Id_Veiculo_Proprietario.TextChanged
+        Rule_Patrimony()
     End Sub
 
     ''' <summary>
