@@ -116,7 +116,7 @@ Public Class Frm_Cadastro_Tipo_Modelo_Veiculo
 
         'Ajusta os botões quando não precisar de aprovação ( Obs.: acima quando informa critério é necessário )
         If istr_Criterion_Owner.Trim.Length = 0 Then
-            Rule_Button_Registration_Default(Me, Tsp_Barra_Opcoes, Tsp_Barra_Opcoes_Tsb_Excluir.Text, True)
+            Rule_Button_Registration_Default(Me, Tsp_Barra_Opcoes, Tsp_Barra_Opcoes_Tsb_Localizar.Text, True)
         Else
             ' Under an owner criterion, the code cannot be typed, so the user stays on the record
             ' the owner chose.

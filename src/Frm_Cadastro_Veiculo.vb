@@ -89,7 +89,7 @@ Partial Public Class Frm_Cadastro_Veiculo
         If Me.istr_Criterion_Owner.Trim.Length = 0 Then
             ' Without an owner criterion the toolbar follows the default rule. A form opened with
             ' a criterion instead keeps its id locked.
-            Rule_Button_Registration_Default(Me, Tsp_Barra_Opcoes, Tsp_Barra_Opcoes_Tsb_Excluir.Text)
+            Rule_Button_Registration_Default(Me, Tsp_Barra_Opcoes, Tsp_Barra_Opcoes_Tsb_Localizar.Text)
         Else
             Me.Txt_Id.Enabled = False
         End If
