@@ -25,11 +25,12 @@ Namespace Global.Falcon_Dic
         End Function
 
         ''' <summary>
-        ''' The caption of a field: the text of its label (Lbl_Rest, or Lbl_ and the sub-table's
-        ''' name for its id, sigla and description), else its column.
+        ''' The caption of a field: a check box's own text, else the text of its label (Lbl_Rest,
+        ''' or Lbl_ and the sub-table's name for its id, sigla and description), else its column.
         ''' </summary>
         Friend Function Get_Label(ByVal Form As Form, ByVal Control As Control) As String
 
+            If TypeOf Control Is CheckBox Then Return Control.Text.Replace("&", "").TrimEnd(":"c, " "c)
             Dim lstr_Rest As String = Control.Name.Substring(Control.Name.IndexOf("_") + 1)
 
             For Each lstr_Name As String In {"Lbl_" & lstr_Rest, "Lbl_" & lstr_Rest.Substring(lstr_Rest.IndexOf("_") + 1)}
