@@ -95,6 +95,18 @@ Namespace Global.Falcon_Rel
                                                e.HasMorePages = lint_Line < Lines.Count
                                            End Sub
 
+                ' Mono's preview has its print button first on a ToolBar, made on loading, and leaves it
+                ' without an action; its preview also keeps the document on its own print controller.
+                AddHandler ldlg.Load, Sub()
+                                          For Each ltbr As ToolBar In ldlg.Controls.OfType(Of ToolBar)
+                                              AddHandler ltbr.ButtonClick, Sub(s, e)
+                                                                               If e.Button IsNot ltbr.Buttons(0) Then Exit Sub
+                                                                               ldoc.PrintController = New StandardPrintController
+                                                                               ldoc.Print()
+                                                                           End Sub
+                                          Next
+                                      End Sub
+
                 ldlg.ShowDialog(Form)
             End Using
 

@@ -193,15 +193,17 @@ Public Module Ui
     End Function
 
     ''' <summary>
-    ''' Prints what the action's print preview holds on the PDF printer and returns its text.
+    ''' Prints what the action's print preview holds with the preview's print button, on the PDF
+    ''' printer, and returns its text.
     ''' </summary>
     Public Function Printed(Action As Action) As String
         Dim lstr_Folder = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Dim lstr_Before = If(IO.Directory.Exists(lstr_Folder), IO.Directory.GetFiles(lstr_Folder), {})
         With_Dialogs(Action, Sub(f)
-                                 Dim ldoc = CType(f, PrintPreviewDialog).Document
-                                 ldoc.PrintController = New Printing.StandardPrintController
-                                 ldoc.Print()
+                                 Dim ltbr = f.Controls.OfType(Of ToolBar).First
+                                 Dim lrct = ltbr.Buttons(0).Rectangle
+                                 Dim lpnt = ltbr.PointToScreen(New Point(lrct.X + lrct.Width \ 2, lrct.Y + lrct.Height \ 2))
+                                 Xdo("mousemove " & lpnt.X & " " & lpnt.Y & " click 1")
                                  f.Close()
                              End Sub)
         Dim lsw = Stopwatch.StartNew
