@@ -50,6 +50,9 @@ Partial Class Frm_Cadastro_Sub_Tabela
         Me.Tsp_Barra_Opcoes_Tsb_Ultimo = New_Button("Ultimo", "Úl&timo", My.Resources.Resources.seta_ultimo32x32)
         Me.Tsp_Barra_Opcoes_Tsb_Fechar = New_Button("Fechar", "&Fechar", My.Resources.Resources.home)
         Me.Tsp_Barra_Opcoes_Tsb_Padrao = New_Button("Padrao", "&Padrão", My.Resources.Resources.start32x32)
+        For Each ltsb As System.Windows.Forms.ToolStripButton In {Me.Tsp_Barra_Opcoes_Tsb_Primeiro, Me.Tsp_Barra_Opcoes_Tsb_Anterior, Me.Tsp_Barra_Opcoes_Tsb_Proximo, Me.Tsp_Barra_Opcoes_Tsb_Ultimo}
+            ltsb.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Next
         Me.Tsp_Barra_Opcoes_Tsb_Fechar.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
         Me.Tsp_Barra_Opcoes_Tsb_Padrao.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
         Me.Tsp_Barra_Opcoes.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Tsp_Barra_Opcoes_Tsb_Novo, Me.Tsp_Barra_Opcoes_Tsb_Salvar, Me.Tsp_Barra_Opcoes_Tsb_Excluir,

@@ -88,6 +88,11 @@ Public Module Ui
     Public Function Open(Of T As Form)(Form As T) As T
         Form.Show()
         Pump(300)
+        ' The form formats its DECIMAL boxes from a thread of its own: wait for it.
+        Dim lsw = Stopwatch.StartNew
+        While Form.Controls.Find("Txt_Capacidade", True).Any(Function(c) c.Tag Is Nothing) AndAlso lsw.ElapsedMilliseconds < 10000
+            Pump(50)
+        End While
         Return Form
     End Function
 
