@@ -244,11 +244,12 @@ Namespace Global.Falcon_Dic
             Try
                 Dim ldic_Columns As Dictionary(Of String, DataRow) = Get_Columns(lstr_Table).Rows.Cast(Of DataRow).ToDictionary(Function(r) CStr(r("COLUMN_NAME")).ToLower)
 
-                For Each lctrl As Control In Get_Fields_Control(Form, lstr_Table)
+                ' Pictures are written only when handed in.
+                For Each lctrl As Control In All_Controls(Form).Where(Function(c) Not TypeOf c Is PictureBox AndAlso ldic_Columns.ContainsKey(Column_Of(c)))
                     Dim lrow_Column As DataRow = ldic_Columns(Column_Of(lctrl))
-                    ' The id is the key, pictures are written only when handed in, and an update
-                    ' never touches ativo: only Exclude and Save_Reactivate change it.
-                    If Column_Of(lctrl) = "id" OrElse TypeOf lctrl Is PictureBox OrElse (Id > 0 AndAlso Column_Of(lctrl) = "ativo") Then Continue For
+                    ' The id is the key, and an update never touches ativo: only Exclude and
+                    ' Save_Reactivate change it.
+                    If Column_Of(lctrl) = "id" OrElse (Id > 0 AndAlso Column_Of(lctrl) = "ativo") Then Continue For
 
                     Dim lobj_Value As Object = Field_Value(lctrl, lrow_Column)
                     If IsDBNull(lobj_Value) AndAlso CStr(lrow_Column("IS_NULLABLE")) = "NO" Then
