@@ -716,7 +716,7 @@ Partial Public Class Frm_Cadastro_Veiculo
         Me.Lbl_Img_Placa.Font = New System.Drawing.Font("Segoe UI", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Lbl_Img_Placa.Location = New System.Drawing.Point(546, 126)
         Me.Lbl_Img_Placa.Name = "Lbl_Img_Placa"
-        Me.Lbl_Img_Placa.Size = New System.Drawing.Size(112, 22)
+        Me.Lbl_Img_Placa.Size = New System.Drawing.Size(112, 26)
         Me.Lbl_Img_Placa.TabIndex = 9
         Me.Lbl_Img_Placa.Text = "XXX-0000"
         Me.Lbl_Img_Placa.TextAlign = System.Drawing.ContentAlignment.BottomCenter

@@ -977,6 +977,9 @@ Partial Public Class Frm_Cadastro_Veiculo
                 End If
             End If
             Rule_Button_Registration_Default(Me, Tsp_Barra_Opcoes, Tsp_Barra_Opcoes_Tsb_Localizar.Text)
+
+            ' The model row follows the brand loaded or cleared, as the muted brand handler would.
+            Rule_Mark_Model()
         End If
 
         ' With an owner criterion, the Id field stays disabled after every search, whatever the
@@ -987,6 +990,9 @@ Partial Public Class Frm_Cadastro_Veiculo
 
         ' Turns the field handlers back on for user edits.
         ibln_control_search = True
+
+        ' The plate picture shows the loaded plate, which the muted plate handler skipped.
+        Txt_Placa_TextChanged(Txt_Placa, EventArgs.Empty)
     End Sub
 
     ''' <summary>

@@ -178,9 +178,9 @@ Namespace Global.Falcon_Dic
         ''' <summary>
         ''' Writes the status strip labels from the record's audit trail (Id 0: no record).
         ''' </summary>
-        Private Sub Show_Status(ByVal Form As Form, ByVal Id As Double)
+        Friend Sub Show_Status(ByVal Form As Form, ByVal Id As Double)
 
-            Dim ltbl As DataTable = Get_Table("SELECT acao, usuario, dt_acao FROM auditoria WHERE tabela = @p0 AND id_registro = @p1 ORDER BY dt_acao, id", Normalize_Table_Name(Form.Name), Id)
+            Dim ltbl As DataTable = If(Id <= 0, New DataTable, Get_Table("SELECT acao, usuario, dt_acao FROM auditoria WHERE tabela = @p0 AND id_registro = @p1 ORDER BY dt_acao, id", Normalize_Table_Name(Form.Name), Id))
             Dim lrow_First As DataRow = ltbl.Rows.Cast(Of DataRow).FirstOrDefault
             Dim lrow_Last As DataRow = ltbl.Rows.Cast(Of DataRow).LastOrDefault
 
@@ -406,7 +406,8 @@ Namespace Global.Falcon_Dic
 #Region "Sub-Tabelas"
 
         ''' <summary>
-        ''' The form's Txt_Id_X, Txt_Sg_X and Txt_Ds_X present for the sub-table X of the name.
+        ''' The form's Txt_Id_X, Txt_Ds_X and Txt_Sg_X present for the sub-table X of the name, in
+        ''' that order: a form that rebuilds a text when a sigla changes reads the new description.
         ''' </summary>
         Public Function Get_Control_Fields_Sub_Tables(ByVal Form As Form, ByVal Name As String, Optional ByVal Aux_Flag As Boolean = False, Optional ByVal Aux_Text As String = "",
                                                       Optional ByVal Aux_Flag_2 As Boolean = False, Optional ByVal Aux_Flag_3 As Boolean = False, Optional ByVal Aux_Flag_4 As Boolean = False,
@@ -414,7 +415,7 @@ Namespace Global.Falcon_Dic
 
             Dim lstr_Table As String = Normalize_Table_Name(Name)
 
-            Return (From lstr_Prefix In {"Txt_Id_", "Txt_Sg_", "Txt_Ds_"}
+            Return (From lstr_Prefix In {"Txt_Id_", "Txt_Ds_", "Txt_Sg_"}
                     From lctrl In All_Controls(Form)
                     Where TypeOf lctrl Is TextBox AndAlso lctrl.Name.StartsWith(lstr_Prefix) AndAlso Normalize_Table_Name(lctrl.Name) = lstr_Table
                     Select lctrl).ToArray
@@ -496,6 +497,8 @@ Namespace Global.Falcon_Dic
         ''' <summary>
         ''' Opens the registration form of the button's sub-table (Btn_Cadastro_X opens
         ''' Frm_Cadastro_X of the calling form's program) on the id, owned by the form, as a dialog.
+        ''' When it closes on a record, the row is filled again from it through the form's
+        ''' Localizar_Sub_Tabelas.
         ''' </summary>
         Public Sub Call_Form(ByVal Form As Form, ByVal Button As Control, ByVal Id As Double, ByVal Criterion As String, Optional ByVal Aux_Text As String = "", Optional ByVal Aux_Text_2 As String = "")
 
@@ -507,10 +510,18 @@ Namespace Global.Falcon_Dic
                 Exit Sub
             End If
 
+            Dim ldbl_Id As Double = 0
             Using lfrm As Form = CType(Activator.CreateInstance(ltyp, New Object() {String.Empty, Id, Criterion}), Form)
                 lfrm.Owner = Form
+                ' The form disposes of itself once closed: its record is read while it closes.
+                AddHandler lfrm.FormClosing, Sub()
+                                                 Dim ltxt_Id As Control = lfrm.Controls.Find("Txt_Id", True).FirstOrDefault
+                                                 ldbl_Id = If(ltxt_Id IsNot Nothing AndAlso IsNumeric(ltxt_Id.Text), CDbl(ltxt_Id.Text), 0)
+                                             End Sub
                 lfrm.ShowDialog()
             End Using
+
+            If ldbl_Id > 0 Then CallByName(Form, "Localizar_Sub_Tabelas", CallType.Method, ldbl_Id, "`" & Normalize_Table_Name(Button.Name) & "`")
 
         End Sub
 

@@ -49,8 +49,11 @@ Namespace Global.Falcon_Sup
             Dim lbln_Insert As Boolean = (lstr_Action = "novo")
             Dim lbln_Edit As Boolean = (lstr_Action = "salvar" OrElse lstr_Action = "localizar") AndAlso ldbl_Id > 0
 
-            'Estados inicial e de inclusão começam com os campos limpos
-            If Not lbln_Edit Then Clear_Fields(All_Controls(Form), Clear_Images)
+            'Estados inicial e de inclusão começam com os campos limpos e sem registro na barra de situação
+            If Not lbln_Edit Then
+                Clear_Fields(All_Controls(Form), Clear_Images)
+                Falcon_Dic.Mod_Query.Show_Status(Form, 0)
+            End If
 
             For Each litem As ToolStripItem In ToolStrip.Items
                 Select Case litem.Name.Substring(litem.Name.LastIndexOf("_") + 1)

@@ -99,6 +99,10 @@ Public Class Test_Records
         Assert.Equal("Mille|1|1500.50|12000", Db.Scalar("SELECT CONCAT(versao, '|', munck, '|', capacidade, '|', km_atual) FROM veiculo WHERE id = 1"))
         Assert.Equal("Fiat - Uno - Mille - Administrativo", Db.Scalar("SELECT descricao FROM veiculo WHERE id = 1"))
         Assert.Equal("Última Movimentação: Alteração", Find(Of StatusStrip)(f, "Sts_Barra_Situacao").Items(1).Text)
+
+        ' Novo starts a record with no history.
+        Tool(f, "Novo").PerformClick()
+        Assert.Equal("Última Movimentação:", Find(Of StatusStrip)(f, "Sts_Barra_Situacao").Items(1).Text)
     End Sub
 
     <Fact>

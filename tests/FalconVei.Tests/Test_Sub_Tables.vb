@@ -89,7 +89,7 @@ Public Class Test_Sub_Tables
     End Sub
 
     <Fact>
-    Public Sub Cadastro_Opens_The_Sub_Table_Form_On_The_Current_Id_And_Its_New_Record_Can_Be_Chosen()
+    Public Sub Cadastro_Opens_The_Sub_Table_Form_On_The_Current_Id_And_The_Row_Shows_What_It_Closes_On()
         Dim f = Open(New Frm_Cadastro_Veiculo)
         Leave(Find(Of TextBox)(f, "Txt_Id_Tipo_Marca_Veiculo"), "2", Find(Of TextBox)(f, "Txt_Sigla"))
         Dim lstr_Shown As String = Nothing
@@ -97,16 +97,24 @@ Public Class Test_Sub_Tables
                      Sub(d)
                          Assert.Equal("Frm_Cadastro_Tipo_Marca_Veiculo", d.Name)
                          lstr_Shown = Find(Of TextBox)(d, "Txt_Descricao").Text
-                         Tool(d, "Novo").PerformClick()
-                         Find(Of TextBox)(d, "Txt_Sigla").Text = "FOR"
-                         Find(Of TextBox)(d, "Txt_Descricao").Text = "Ford"
+                         Find(Of TextBox)(d, "Txt_Descricao").Text = "Volks"
                          Tool(d, "Salvar").PerformClick()
                          Tool(d, "Fechar").PerformClick()
                      End Sub)
         Assert.Equal("Volkswagen", lstr_Shown)
+        Assert.Equal("2|VW|Volks", Boxes(f, "Tipo_Marca_Veiculo"))
+        Assert.StartsWith("Volks - ", Find(Of TextBox)(f, "Txt_Descricao").Text)
 
-        With_Dialogs(Sub() Find(Of Button)(f, "Btn_Localiza_Tipo_Marca_Veiculo").PerformClick(), Choose("ford"))
-        Assert.Equal("3|FOR|Ford", Boxes(f, "Tipo_Marca_Veiculo"))
+        ' A record saved there fills the row.
+        With_Dialogs(Sub() Find(Of Button)(f, "Btn_Cadastro_Tipo_Combustivel_Veiculo").PerformClick(),
+                     Sub(d)
+                         Tool(d, "Novo").PerformClick()
+                         Find(Of TextBox)(d, "Txt_Sigla").Text = "ELE"
+                         Find(Of TextBox)(d, "Txt_Descricao").Text = "Elétrico"
+                         Tool(d, "Salvar").PerformClick()
+                         Tool(d, "Fechar").PerformClick()
+                     End Sub)
+        Assert.Equal("3|ELE|Elétrico", Boxes(f, "Tipo_Combustivel_Veiculo"))
 
         ' The model form opens on the brand's models only.
         With_Dialogs(Sub() Find(Of Button)(f, "Btn_Cadastro_Tipo_Modelo_Veiculo").PerformClick(),
