@@ -208,7 +208,8 @@ Namespace Global.Falcon_Dic
                 Dim lstr_Table As String = Table_Or_View.Replace("`", "")
                 If Controls Is Nothing Then Controls = Get_Fields_Control(Form, lstr_Table)
 
-                Dim ltbl As DataTable = Get_Table("SELECT * FROM `" & lstr_Table & "`" & Navigate_Where(Navigate_Type, Criterion), Id)
+                ' A typed id ("") loads its record whatever its ativo, as Broad does.
+                Dim ltbl As DataTable = Get_Table("SELECT * FROM `" & lstr_Table & "`" & Navigate_Where(If(Navigate_Type = "", CO_Navigate_Broad, Navigate_Type), Criterion), Id)
 
                 If ltbl.Rows.Count = 0 Then
                     Clear_Fields(Controls, True)

@@ -82,8 +82,8 @@ Public Class Test_Records
         Assert.Equal("GHI-9012", Find(Of TextBox)(f, "Txt_Placa").Text)
         Assert.True(Tool(f, "Excluir").Enabled)
 
-        ' A deactivated record is not found by its id, and an unknown id clears the form.
-        Leave(Find(Of TextBox)(f, "Txt_Id"), "2", Find(Of TextBox)(f, "Txt_Sigla"))
+        ' An unknown id clears the form.
+        Leave(Find(Of TextBox)(f, "Txt_Id"), "9", Find(Of TextBox)(f, "Txt_Sigla"))
         Assert.Equal("0", Find(Of TextBox)(f, "Txt_Id").Text)
         Assert.Equal("", Find(Of TextBox)(f, "Txt_Sigla").Text)
         Assert.False(Tool(f, "Excluir").Enabled)
@@ -128,6 +128,7 @@ Public Class Test_Records
     Public Sub Excluir_Asks_Then_Deactivates()
         Dim f = Open(New Frm_Cadastro_Tipo_Modelo_Veiculo)
         Leave(Find(Of TextBox)(f, "Txt_Id"), "1", Find(Of TextBox)(f, "Txt_Sigla"))
+        Tool(f, "Salvar").PerformClick()
         With_Dialogs(Sub() Tool(f, "Excluir").PerformClick(), Reply(DialogResult.No))
         Assert.True(CBool(Db.Scalar("SELECT ativo FROM tipo_modelo_veiculo WHERE id = 1")))
         Assert.Equal("1", Find(Of TextBox)(f, "Txt_Id").Text)
@@ -135,19 +136,23 @@ Public Class Test_Records
         With_Dialogs(Sub() Tool(f, "Excluir").PerformClick(), Reply(DialogResult.Yes))
         Assert.False(CBool(Db.Scalar("SELECT ativo FROM tipo_modelo_veiculo WHERE id = 1")))
         Assert.Equal("0", Find(Of TextBox)(f, "Txt_Id").Text)
-        Assert.Equal("Exclusão", Db.Scalar("SELECT acao FROM auditoria WHERE id_registro = 1 AND tabela = 'tipo_modelo_veiculo'"))
+        Assert.Equal("Exclusão", Db.Scalar("SELECT acao FROM auditoria WHERE id_registro = 1 AND tabela = 'tipo_modelo_veiculo' ORDER BY id DESC LIMIT 1"))
+        Assert.Equal("Cadastrado em:__/__/____", Find(Of StatusStrip)(f, "Sts_Barra_Situacao").Items(0).Text)
     End Sub
 
     <Fact>
-    Public Sub A_Deactivated_Record_Opened_By_Id_Asks_On_Salvar_To_Be_Reactivated()
-        Dim f = Open(New Frm_Cadastro_Veiculo("", 2))
+    Public Sub A_Deactivated_Record_Typed_By_Id_Asks_On_Salvar_To_Be_Reactivated()
+        Dim f = Open(New Frm_Cadastro_Veiculo)
+        Leave(Find(Of TextBox)(f, "Txt_Id"), "2", Find(Of TextBox)(f, "Txt_Sigla"))
         Assert.Equal("V2", Find(Of TextBox)(f, "Txt_Sigla").Text)
         Assert.False(Find(Of CheckBox)(f, "Chk_Ativo").Checked)
+        Assert.True(Tool(f, "Salvar").Enabled)
 
         With_Dialogs(Sub() Tool(f, "Salvar").PerformClick(), Reply(DialogResult.No))
         Assert.False(CBool(Db.Scalar("SELECT ativo FROM veiculo WHERE id = 2")))
         Assert.Contains("reativar", With_Dialogs(Sub() Tool(f, "Salvar").PerformClick(), Reply(DialogResult.Yes))(0))
         Assert.True(CBool(Db.Scalar("SELECT ativo FROM veiculo WHERE id = 2")))
+        Assert.Equal("Reativação", Db.Scalar("SELECT acao FROM auditoria WHERE tabela = 'veiculo' AND id_registro = 2"))
 
         ' An edit saved after the reactivation keeps the record active.
         Tool(f, "Salvar").PerformClick()

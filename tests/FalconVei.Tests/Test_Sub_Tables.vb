@@ -60,6 +60,11 @@ Public Class Test_Sub_Tables
         Leave(Find(Of TextBox)(f, "Txt_Id_Tipo_Uso_Veiculo"), "9", Find(Of TextBox)(f, "Txt_Sigla"))
         Assert.Equal("0||", Boxes(f, "Tipo_Uso_Veiculo"))
 
+        ' A deactivated record is refused.
+        Db.Scalar("UPDATE tipo_combustivel_veiculo SET ativo = 0 WHERE id = 2")
+        Leave(Find(Of TextBox)(f, "Txt_Id_Tipo_Combustivel_Veiculo"), "2", Find(Of TextBox)(f, "Txt_Sigla"))
+        Assert.Equal("0||", Boxes(f, "Tipo_Combustivel_Veiculo"))
+
         ' The model typed must belong to the brand.
         Leave(Find(Of TextBox)(f, "Txt_Id_Tipo_Marca_Veiculo"), "1", Find(Of TextBox)(f, "Txt_Sigla"))
         Leave(Find(Of TextBox)(f, "Txt_Id_Tipo_Modelo_Veiculo"), "3", Find(Of TextBox)(f, "Txt_Sigla"))
