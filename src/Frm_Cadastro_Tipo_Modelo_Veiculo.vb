@@ -151,21 +151,21 @@ Public Class Frm_Cadastro_Tipo_Modelo_Veiculo
                     Tsp_Barra_Opcoes_Tsb_Novo.PerformClick()
                 Case Keys.S
                     e.SuppressKeyPress = True
-                    Tsp_Barra_Opcoes_Tsb_Salvar.PerformClick()
+                    If Tsp_Barra_Opcoes_Tsb_Salvar.Enabled Then Tsp_Barra_Opcoes_Tsb_Salvar.PerformClick()
                 Case Keys.E
                     e.SuppressKeyPress = True
-                    Tsp_Barra_Opcoes_Tsb_Excluir.PerformClick()
+                    If Tsp_Barra_Opcoes_Tsb_Excluir.Enabled Then Tsp_Barra_Opcoes_Tsb_Excluir.PerformClick()
                 Case Keys.L
                     e.SuppressKeyPress = True
-                    Tsp_Barra_Opcoes_Tsb_Localizar.PerformClick()
+                    If Tsp_Barra_Opcoes_Tsb_Localizar.Enabled Then Tsp_Barra_Opcoes_Tsb_Localizar.PerformClick()
                 Case Keys.I
                     e.SuppressKeyPress = True
-                    Tsp_Barra_Opcoes_Tsb_Imprimir.PerformClick()
+                    If Tsp_Barra_Opcoes_Tsb_Imprimir.Enabled Then Tsp_Barra_Opcoes_Tsb_Imprimir.PerformClick()
                 Case Keys.B
                     e.SuppressKeyPress = True
                 Case Keys.P
                     e.SuppressKeyPress = True
-                    Tsp_Barra_Opcoes_Tsb_Padrao.PerformClick()
+                    If Tsp_Barra_Opcoes_Tsb_Padrao.Enabled Then Tsp_Barra_Opcoes_Tsb_Padrao.PerformClick()
                 Case Keys.F
                     e.SuppressKeyPress = True
                     ' While Fechar is disabled, Ctrl+F and Esc run Novo instead of closing.

@@ -125,27 +125,27 @@ Partial Public Class Frm_Cadastro_Veiculo
 
             Select Case e.KeyCode
 
-                ' Shortcuts go through PerformClick, so they run the same handler as a mouse click
-                ' on that button.
+                ' Shortcuts go through PerformClick while their button is on, so they run the same
+                ' handler as a mouse click on that button.
                 Case Keys.N 'CTRL+N
                     e.SuppressKeyPress = True
                     Tsp_Barra_Opcoes_Tsb_Novo.PerformClick()
 
                 Case Keys.S 'CTRL+S
                     e.SuppressKeyPress = True
-                    Tsp_Barra_Opcoes_Tsb_Salvar.PerformClick()
+                    If Tsp_Barra_Opcoes_Tsb_Salvar.Enabled Then Tsp_Barra_Opcoes_Tsb_Salvar.PerformClick()
 
                 Case Keys.E 'CTRL+E
                     e.SuppressKeyPress = True
-                    Tsp_Barra_Opcoes_Tsb_Excluir.PerformClick()
+                    If Tsp_Barra_Opcoes_Tsb_Excluir.Enabled Then Tsp_Barra_Opcoes_Tsb_Excluir.PerformClick()
 
                 Case Keys.L 'CTRL+L
                     e.SuppressKeyPress = True
-                    Tsp_Barra_Opcoes_Tsb_Localizar.PerformClick()
+                    If Tsp_Barra_Opcoes_Tsb_Localizar.Enabled Then Tsp_Barra_Opcoes_Tsb_Localizar.PerformClick()
 
                 Case Keys.I 'CTRL+I
                     e.SuppressKeyPress = True
-                    Tsp_Barra_Opcoes_Tsb_Imprimir.PerformClick()
+                    If Tsp_Barra_Opcoes_Tsb_Imprimir.Enabled Then Tsp_Barra_Opcoes_Tsb_Imprimir.PerformClick()
 
                 ' CTRL+B only swallows the key and triggers no action.
                 Case Keys.B 'CTRL+B
@@ -153,7 +153,7 @@ Partial Public Class Frm_Cadastro_Veiculo
 
                 Case Keys.P 'CTRL+P
                     e.SuppressKeyPress = True
-                    Tsp_Barra_Opcoes_Tsb_Padrao.PerformClick()
+                    If Tsp_Barra_Opcoes_Tsb_Padrao.Enabled Then Tsp_Barra_Opcoes_Tsb_Padrao.PerformClick()
 
                 Case Keys.F
                     e.SuppressKeyPress = True

@@ -157,20 +157,20 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' Runs the action; the modal dialogs it opens get the handlers, in order. Returns the texts
-    ''' of the message boxes.
+    ''' Runs the action; the modal dialogs it opens get the handlers, in order, and those past the
+    ''' handlers are cancelled. Returns the texts of the message boxes.
     ''' </summary>
     Public Function With_Dialogs(Action As Action, ParamArray Handlers() As Action(Of Form)) As List(Of String)
         Dim lqueue As New Queue(Of Action(Of Form))(Handlers)
-        Dim lseen As New HashSet(Of Form)
+        Dim lseen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
         Dim ltexts As New List(Of String)
         Using ltmr As New Timer With {.Interval = 150}
             AddHandler ltmr.Tick, Sub()
                                       Dim ldlg = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not lseen.Contains(f))
-                                      If ldlg Is Nothing OrElse lqueue.Count = 0 Then Exit Sub
+                                      If ldlg Is Nothing Then Exit Sub
                                       lseen.Add(ldlg)
                                       ltexts.Add(Message_Of(ldlg))
-                                      lqueue.Dequeue()(ldlg)
+                                      If lqueue.Count = 0 Then ldlg.DialogResult = DialogResult.Cancel Else lqueue.Dequeue()(ldlg)
                                   End Sub
             ltmr.Start()
             Action()

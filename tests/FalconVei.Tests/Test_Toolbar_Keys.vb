@@ -59,6 +59,29 @@ Public Class Test_Toolbar_Keys
     End Sub
 
     <Fact>
+    Public Sub Ctrl_Shortcuts_Of_Buttons_That_Are_Off_Do_Nothing()
+        Dim f = Open(New Frm_Cadastro_Veiculo)
+        Find(Of TextBox)(f, "Txt_Sigla").Text = "V4"
+        Assert.Empty(With_Dialogs(Sub()
+                                      Ctrl("s")
+                                      Ctrl("e")
+                                      Ctrl("p")
+                                  End Sub))
+        Assert.Equal(3L, CLng(Db.Scalar("SELECT COUNT(*) FROM veiculo")))
+
+        Tool(f, "Novo").PerformClick()
+        Assert.Empty(With_Dialogs(Sub()
+                                      Ctrl("l")
+                                      Ctrl("i")
+                                  End Sub))
+        Assert.Equal("&Cancelar", Tool(f, "Novo").Text)
+
+        ' Cancelled, Localizar is on again.
+        Press("Escape")
+        With_Dialogs(Sub() Ctrl("l"), Reply(DialogResult.Cancel, "Frm_Pesquisa"))
+    End Sub
+
+    <Fact>
     Public Sub Number_Boxes_Refuse_Letters_And_The_Plate_Takes_Upper_Case_Letters_And_Digits()
         Dim f = Open(New Frm_Cadastro_Veiculo)
         Type_Into(Find(Of TextBox)(f, "Txt_Placa"), "abc-1d2$3")
