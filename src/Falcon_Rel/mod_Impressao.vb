@@ -76,20 +76,24 @@ Namespace Global.Falcon_Rel
         Private Sub Print_Lines(ByVal Form As Form, ByVal Lines As List(Of String))
 
             Dim lint_Line As Integer = 0
+            Dim lsng_Scale As Single = 1
 
             Using ldoc As New PrintDocument With {.DocumentName = Form.Text},
                   lfnt As New Font(FontFamily.GenericMonospace, 9),
                   lfnt_Title As New Font(FontFamily.GenericSansSerif, 14, FontStyle.Bold),
-                  ldlg As New PrintPreviewDialog With {.Name = "Ppd_Impressao", .Document = ldoc}
+                  ldlg As New Preview_Dialog With {.Name = "Ppd_Impressao", .Document = ldoc}
 
                 AddHandler ldoc.BeginPrint, Sub() lint_Line = 0
+                ' The page is laid out in hundredths of an inch, line heights too, so that the preview and
+                ' the printer break the pages alike; lsng_Scale turns them into the printer's units.
                 AddHandler ldoc.PrintPage, Sub(s, e)
+                                               e.Graphics.ScaleTransform(lsng_Scale, lsng_Scale)
                                                Dim lsng_Y As Single = e.MarginBounds.Top
                                                e.Graphics.DrawString(Form.Text, lfnt_Title, Brushes.Black, e.MarginBounds.Left, lsng_Y)
-                                               lsng_Y += lfnt_Title.GetHeight(e.Graphics) * 2
-                                               While lint_Line < Lines.Count AndAlso lsng_Y + lfnt.GetHeight(e.Graphics) <= e.MarginBounds.Bottom
+                                               lsng_Y += lfnt_Title.GetHeight(100) * 2
+                                               While lint_Line < Lines.Count AndAlso lsng_Y + lfnt.GetHeight(100) <= e.MarginBounds.Bottom
                                                    e.Graphics.DrawString(Lines(lint_Line), lfnt, Brushes.Black, e.MarginBounds.Left, lsng_Y)
-                                                   lsng_Y += lfnt.GetHeight(e.Graphics)
+                                                   lsng_Y += lfnt.GetHeight(100)
                                                    lint_Line += 1
                                                End While
                                                e.HasMorePages = lint_Line < Lines.Count
@@ -97,12 +101,16 @@ Namespace Global.Falcon_Rel
 
                 ' Mono's preview has its print button first on a ToolBar, made on loading, and leaves it
                 ' without an action; its preview also keeps the document on its own print controller.
+                ' Its printer graphics draws page units as points: lsng_Scale turns hundredths of an
+                ' inch into points while it prints.
                 AddHandler ldlg.Load, Sub()
                                           For Each ltbr As ToolBar In ldlg.Controls.OfType(Of ToolBar)
                                               AddHandler ltbr.ButtonClick, Sub(s, e)
                                                                                If e.Button IsNot ltbr.Buttons(0) Then Exit Sub
                                                                                ldoc.PrintController = New StandardPrintController
+                                                                               lsng_Scale = 0.72
                                                                                ldoc.Print()
+                                                                               lsng_Scale = 1
                                                                            End Sub
                                           Next
                                       End Sub
@@ -111,6 +119,21 @@ Namespace Global.Falcon_Rel
             End Using
 
         End Sub
+
+        ''' <summary>
+        ''' The print preview, which closes by its dialog result. Mono's form ignores a close while
+        ''' another modal form is the active one, and with no window manager to move the focus to the
+        ''' preview, the active form stays the registration form that opened it as a dialog.
+        ''' </summary>
+        Private Class Preview_Dialog
+            Inherits PrintPreviewDialog
+
+            Protected Overrides Sub WndProc(ByRef m As Message)
+                Const WM_CLOSE As Integer = &H10
+                If m.Msg = WM_CLOSE Then DialogResult = DialogResult.Cancel Else MyBase.WndProc(m)
+            End Sub
+
+        End Class
 
     End Module
 
