@@ -88,12 +88,13 @@ Namespace Global.Falcon_Rel
                 ' the printer break the pages alike; lsng_Scale turns them into the printer's units.
                 AddHandler ldoc.PrintPage, Sub(s, e)
                                                e.Graphics.ScaleTransform(lsng_Scale, lsng_Scale)
+                                               Dim lsng_Line As Single = lfnt.GetHeight(100)
                                                Dim lsng_Y As Single = e.MarginBounds.Top
                                                e.Graphics.DrawString(Form.Text, lfnt_Title, Brushes.Black, e.MarginBounds.Left, lsng_Y)
                                                lsng_Y += lfnt_Title.GetHeight(100) * 2
-                                               While lint_Line < Lines.Count AndAlso lsng_Y + lfnt.GetHeight(100) <= e.MarginBounds.Bottom
+                                               While lint_Line < Lines.Count AndAlso lsng_Y + lsng_Line <= e.MarginBounds.Bottom
                                                    e.Graphics.DrawString(Lines(lint_Line), lfnt, Brushes.Black, e.MarginBounds.Left, lsng_Y)
-                                                   lsng_Y += lfnt.GetHeight(100)
+                                                   lsng_Y += lsng_Line
                                                    lint_Line += 1
                                                End While
                                                e.HasMorePages = lint_Line < Lines.Count
