@@ -87,6 +87,7 @@ Namespace Global.Falcon_Rel
                 ' The page is laid out in hundredths of an inch, line heights too, so that the preview and
                 ' the printer break the pages alike; lsng_Scale turns them into the printer's units.
                 AddHandler ldoc.PrintPage, Sub(s, e)
+                                               e.Graphics.ResetTransform()
                                                e.Graphics.ScaleTransform(lsng_Scale, lsng_Scale)
                                                Dim lsng_Line As Single = lfnt.GetHeight(100)
                                                Dim lsng_Y As Single = e.MarginBounds.Top

@@ -199,9 +199,9 @@ Public Module Ui
 
     ''' <summary>
     ''' Prints what the action's print preview holds with the preview's print button, on the PDF
-    ''' printer, and returns its text.
+    ''' printer, and returns its text; Pdf gets the file printed.
     ''' </summary>
-    Public Function Printed(Action As Action) As String
+    Public Function Printed(Action As Action, Optional ByRef Pdf As String = Nothing) As String
         Dim lstr_Folder = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Dim lstr_Before = If(IO.Directory.Exists(lstr_Folder), IO.Directory.GetFiles(lstr_Folder), {})
         With_Dialogs(Action, Sub(f)
@@ -217,12 +217,20 @@ Public Module Ui
             Dim lstr_New = If(IO.Directory.Exists(lstr_Folder), IO.Directory.GetFiles(lstr_Folder, "*.pdf").Except(lstr_Before).FirstOrDefault, Nothing)
             If lstr_New IsNot Nothing Then
                 Pump(1000)
-                Using lprc = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & lstr_New & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                    Return lprc.StandardOutput.ReadToEnd
-                End Using
+                Pdf = lstr_New
+                Return Pdf_Text(Pdf, "-layout")
             End If
         Loop While lsw.ElapsedMilliseconds < 30000
         Throw New TimeoutException("no PDF printed")
+    End Function
+
+    ''' <summary>
+    ''' What pdftotext reads from the PDF with the options.
+    ''' </summary>
+    Public Function Pdf_Text(Pdf As String, Options As String) As String
+        Using lprc = Process.Start(New ProcessStartInfo("pdftotext", Options & " """ & Pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Return lprc.StandardOutput.ReadToEnd
+        End Using
     End Function
 
 End Module

@@ -30,12 +30,17 @@ Public Class Test_Print
             Db.Scalar("INSERT INTO tipo_modelo_veiculo (sigla, descricao, id_tipo_marca_veiculo) VALUES (@p0, @p1, 1)", "M" & i, "Modelo " & i)
         Next
         Dim f = Open(New Frm_Cadastro_Tipo_Modelo_Veiculo)
-        Dim lstr_Lines = Printed(Sub() Tool(f, "Imprimir").PerformClick()).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(l) l.Trim).ToList
+        Dim lstr_Pdf As String = Nothing
+        Dim lstr_Lines = Printed(Sub() Tool(f, "Imprimir").PerformClick(), lstr_Pdf).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(l) l.Trim).ToList
         Assert.Contains(lstr_Lines, Function(l) l.StartsWith("1") AndAlso l.Contains("UNO") AndAlso l.Contains("Uno") AndAlso l.EndsWith("Sim"))
         Assert.Contains(lstr_Lines, Function(l) l.StartsWith("3") AndAlso l.Contains("com teto solar e rodas 8 ") AndAlso l.EndsWith("Sim"))
         Assert.Contains(lstr_Lines, Function(l) l.StartsWith("80") AndAlso l.Contains("Modelo 80") AndAlso l.EndsWith("Sim"))
         Assert.DoesNotContain(lstr_Lines, Function(l) l.Contains("Palio"))
         Assert.True(lstr_Lines.FindIndex(Function(l) l.Contains("UNO")) < lstr_Lines.FindIndex(Function(l) l.Contains("GOL")))
+        ' Page 2's title, its first word, stands where and as large as page 1's.
+        Dim lstr_Titles = Text.RegularExpressions.Regex.Matches(Pdf_Text(lstr_Pdf, "-bbox"), "<page[^>]*>\s*<word ([^>]*)>").Cast(Of Text.RegularExpressions.Match).Select(Function(m) m.Groups(1).Value).ToList
+        Assert.Equal(2, lstr_Titles.Count)
+        Assert.Equal(lstr_Titles(0), lstr_Titles(1))
     End Sub
 
     <Fact>
