@@ -1,4 +1,3 @@
-Imports System.Threading
 Imports Falcon_Dic.Clas_Objetos
 Imports Falcon_Dic.Clas_Pesquisa
 Imports Falcon_Dic.Mod_Query
@@ -43,9 +42,7 @@ Public Class Frm_Cadastro_Sub_Tabela
         istr_Table_Name = "`" & Normalize_Table_Name(Me.Name.ToString) & "`"
 
         'Amazena os controles do painel para pesquisa
-        Dim Thread_Initialize_Controls As New Thread(AddressOf Initialize_Controls)
-        Thread_Initialize_Controls.IsBackground = True
-        Thread_Initialize_Controls.Start()
+        Initialize_Controls()
 
         'Localiza o Registro, caso tenha sido passado um Id válido
         If Id > 0 Then

@@ -1,4 +1,3 @@
-Imports System.Threading
 Imports Falcon_Dic.Clas_Objetos
 Imports Falcon_Dic.Clas_Pesquisa
 Imports Falcon_Dic.Mod_Query
@@ -63,11 +62,9 @@ Public Class Frm_Cadastro_Tipo_Modelo_Veiculo
         End If
 
         'Amazena os controles do painel para pesquisa
-        Dim Thread_Initialize_Controls As New Thread(AddressOf Initialize_Controls)
-        ' As a background thread, it does not keep the process alive if the form closes first.
-        Thread_Initialize_Controls.IsBackground = True
-        ' This thread fills ICtrl_Fields_Control_Search, which Localizar passes to Search.
-        Thread_Initialize_Controls.Start()
+        ' On the UI thread, so ICtrl_Fields_Control_Search is filled before Localizar passes it
+        ' to Search.
+        Initialize_Controls()
 
         'Localiza o Registro, caso tenha sido passado um Id válido
         If Id > 0 Then

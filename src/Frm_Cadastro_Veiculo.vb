@@ -594,9 +594,7 @@ Partial Public Class Frm_Cadastro_Veiculo
         End If
 
         'Inicializa controles 
-        Dim lthrStart_Controls As New System.Threading.Thread(AddressOf Initialize_Controls)
-        lthrStart_Controls.IsBackground = True
-        lthrStart_Controls.Start()
+        Initialize_Controls()
 
         '  Inicializa valor padrão property Id
         If Id > 0 Then
