@@ -270,7 +270,13 @@ Public Class Frm_Cadastro_Sub_Tabela
             .Filter = "PNG|*.png|JPEG|*.jpg|BMP|*.bmp"
             .Multiselect = False
             .Title = "Selecione uma imagem"
-            If .ShowDialog() = Windows.Forms.DialogResult.OK Then Pbx_Logo_Marca.Image = Image.FromFile(.FileName)
+            If .ShowDialog() = Windows.Forms.DialogResult.OK Then
+                Dim limg_Old As Image = Pbx_Logo_Marca.Image
+                Using limg_File As Image = Image.FromFile(.FileName)
+                    Pbx_Logo_Marca.Image = New Bitmap(limg_File)
+                End Using
+                If limg_Old IsNot Nothing Then limg_Old.Dispose()
+            End If
         End With
     End Sub
 #End Region

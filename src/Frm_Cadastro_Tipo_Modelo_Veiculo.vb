@@ -485,8 +485,14 @@ Public Class Frm_Cadastro_Tipo_Modelo_Veiculo
         'Verifica o arquivo escolhido
 
         With Ofd_Imagens
-            ' Image.FromFile keeps the file open for as long as the image is alive.
-            DirectCast(.Tag, PictureBox).Image = Image.FromFile(.FileName)
+            ' A copy of the file's image, so the file is closed at once; the image it replaces is
+            ' released.
+            Dim lpbx_Image As PictureBox = DirectCast(.Tag, PictureBox)
+            Dim limg_Old As Image = lpbx_Image.Image
+            Using limg_File As Image = Image.FromFile(.FileName)
+                lpbx_Image.Image = New Bitmap(limg_File)
+            End Using
+            If limg_Old IsNot Nothing Then limg_Old.Dispose()
             ' Cleared after use so the next double click sets it again.
             .Tag = String.Empty
         End With
