@@ -282,36 +282,36 @@ Partial Public Class Frm_Cadastro_Veiculo
 
         ' Matching is done on the lowercased button name with Contains, and the branches are tried
         ' in order. A name that contains more than one key takes the first branch.
-        Dim lstr_Bnt_Name As String = sender.Name.ToString.ToLower
+        Dim lstr_Btn_Name As String = sender.Name.ToString.ToLower
 
 
-        If lstr_Bnt_Name.Contains(CO_Btn_Manager_Search) Then
+        If lstr_Btn_Name.Contains(CO_Btn_Manager_Search) Then
 
             Search_Table_Dinamic(Me, CO_Method_Search_Default, istr_Table_Name, istr_Criterion_Owner)
 
-        ElseIf lstr_Bnt_Name.Contains(CO_Btn_Manager_Next) Then
+        ElseIf lstr_Btn_Name.Contains(CO_Btn_Manager_Next) Then
 
             'Chama método de localização 
             Localizar(Convert.ToDouble(IIf(IsNumeric(Txt_Id.Text), Txt_Id.Text, 0)), CO_Navigate_Next)
 
-        ElseIf lstr_Bnt_Name.Contains(CO_Btn_Manager_Previous) Then
+        ElseIf lstr_Btn_Name.Contains(CO_Btn_Manager_Previous) Then
 
             'Chama método de localização 
             Localizar(Convert.ToDouble(IIf(IsNumeric(Txt_Id.Text), Txt_Id.Text, 1)), CO_Navigate_Previous)
 
-        ElseIf lstr_Bnt_Name.Contains(CO_Btn_Manager_First) Then
+        ElseIf lstr_Btn_Name.Contains(CO_Btn_Manager_First) Then
 
             'Chama método de localização 
             Localizar(0, CO_Navigate_First)
 
-        ElseIf lstr_Bnt_Name.Contains(CO_Btn_Manager_Last) Then
+        ElseIf lstr_Btn_Name.Contains(CO_Btn_Manager_Last) Then
 
             'Chama método de localização 
             Localizar(0, CO_Navigate_Last)
 
         End If
 
-        lstr_Bnt_Name = Nothing
+        lstr_Btn_Name = Nothing
 
     End Sub
 
@@ -397,12 +397,11 @@ Partial Public Class Frm_Cadastro_Veiculo
 
         'Procura controle Text_Box irmão 
         'Referência Id
-        Dim CTX() As Control = Me.Controls.Find(sender.Name.ToString.Replace(CO_Button_Registration, CO_TextBox_Id), True)
+        Dim lCtrl_Found_Controls() As Control = Me.Controls.Find(sender.Name.ToString.Replace(CO_Button_Registration, CO_TextBox_Id), True)
 
-        For Each ctrl As Control In CTX
-            Dim T As TextBox = CType(ctrl, TextBox)
-            If Not TypeOf T Is TextBox Then Continue For
-            lCtrl_Text_Box = T
+        For Each ctrl As Control In lCtrl_Found_Controls
+            If Not TypeOf ctrl Is TextBox Then Continue For
+            lCtrl_Text_Box = CType(ctrl, TextBox)
         Next
 
         'Chama procedimentos para buscar sub-tabela
@@ -641,9 +640,8 @@ Partial Public Class Frm_Cadastro_Veiculo
 
             ' If several controls match, the last one found is the one passed on.
             For Each Ctrl_Control In Ctrl_Controls
-                Dim Ctrl_Object As Button = CType(Ctrl_Control, Button)
-                If TypeOf Ctrl_Object Is Button Then
-                    Btn_Button = Ctrl_Object
+                If TypeOf Ctrl_Control Is Button Then
+                    Btn_Button = CType(Ctrl_Control, Button)
                 End If
             Next
             ' CallByName resolves the method from a string at run time, so renaming the target
@@ -860,7 +858,7 @@ Partial Public Class Frm_Cadastro_Veiculo
     Private Sub Self_Description_Vehicle()
         ' Right keeps the last 255 characters, so overlong text loses the brand at the start.
         ' Empty parts still leave their " - " separators.
-        Txt_Descricao.Text = Strings.Right(CStr(Txt_Ds_Tipo_Marca_Veiculo.Text & " - " & Txt_Ds_Tipo_Modelo_Veiculo.Text & " - " & Txt_Versao.Text & " - " & Txt_Ds_Tipo_Uso_Veiculo.Text), 255)
+        Txt_Descricao.Text = Strings.Right(Txt_Ds_Tipo_Marca_Veiculo.Text & " - " & Txt_Ds_Tipo_Modelo_Veiculo.Text & " - " & Txt_Versao.Text & " - " & Txt_Ds_Tipo_Uso_Veiculo.Text, 255)
     End Sub
 
     ''' <summary>
@@ -936,18 +934,18 @@ Partial Public Class Frm_Cadastro_Veiculo
 
         ' Search returns 1 when a record is loaded and 0 when none is found. At -1 only the owner
         ' check below runs.
-        Dim IInt_Result As Integer = -1
+        Dim lint_Result As Integer = -1
 
         ' Mutes the field handlers while Search writes into the controls, so nothing below is
         ' recomputed by events.
         ibln_control_search = False
 
         ' A non-blank view name takes precedence over the table name.
-        IInt_Result = Search(Me, ICtrl_Fields_Control_Search, CStr(IIf(Me.istr_View_Name.Trim.Length = 0, Me.istr_Table_Name, Me.istr_View_Name)), Id, Me.istr_Criterion_Owner, Navigate_Type)
+        lint_Result = Search(Me, ICtrl_Fields_Control_Search, CStr(IIf(Me.istr_View_Name.Trim.Length = 0, Me.istr_Table_Name, Me.istr_View_Name)), Id, Me.istr_Criterion_Owner, Navigate_Type)
 
-        If IInt_Result > -1 Then
+        If lint_Result > -1 Then
 
-            If IInt_Result = 1 Then
+            If lint_Result = 1 Then
 
                 Me.idbl_Ctrl_Ids = CDbl(IIf(IsNumeric(Txt_Id.Text), Txt_Id.Text, 0))
 
@@ -966,11 +964,11 @@ Partial Public Class Frm_Cadastro_Veiculo
                 Txt_Km_Atual.BackColor = SystemColors.Info
                 Self_Description_Vehicle()
 
-            ElseIf IInt_Result = 0 Then
+            ElseIf lint_Result = 0 Then
 
                 ' The Id is reset to 0 only when the user can edit it.
                 If Txt_Id.Enabled Then
-                    Txt_Id.Text = CStr(0)
+                    Txt_Id.Text = "0"
                     Txt_Id.Focus()
                 End If
             End If
@@ -998,13 +996,11 @@ Partial Public Class Frm_Cadastro_Veiculo
     ''' </summary>
     Public Sub Localizar_Sub_Tabelas(Id As Double, Table_Name As String)
 
-        Dim ldbl_Id As Double = Id
-        Dim lstr_Table_Name As String = Table_Name
         ' Backticks are stripped only for the control lookup. The original name is still passed to
         ' Search_Sub_Table_Default.
         Dim lctrl_Control_Search As Control() = Get_Control_Fields_Sub_Tables(Me, Table_Name.Replace("`", ""), True, "", True, True, False, False, "")
 
-        Search_Sub_Table_Default(ldbl_Id, lstr_Table_Name, lctrl_Control_Search, "", CO_Navigate_Broad, "", "", Nothing)
+        Search_Sub_Table_Default(Id, Table_Name, lctrl_Control_Search, "", CO_Navigate_Broad, "", "", Nothing)
 
         ' A sub-table search can change the brand Id while the TextChanged rule may be muted, so
         ' the model controls are re-evaluated here.
